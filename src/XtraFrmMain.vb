@@ -247,25 +247,29 @@ Public Class XtraFrmMain
                     Next
                     If Not blnFlagExist Then
                         Dim DailyStock = New XtraUserCtrlReportViewer("", m_strDailyStockFilterString, m_strStockSummaryFilterString, CDate(Format(CDate(updStartDate.Text.Trim), g_dateConst)), gLKGroup.Text.Trim, gLKGroup.EditValue.ToString.Trim, department)
+                        tabDailyStock.Controls.Add(DailyStock)
+                        XtraTabControlMain.TabPages.Add(tabDailyStock)
+                        XtraTabControlMain.SelectedTabPageIndex = XtraTabControlMain.TabPages.IndexOf(tabDailyStock)
                         If Not DailyStock.g_IsRecordExist Then
+                            DailyStock.Dispose()
+                            tabDailyStock.Dispose()
                             GEN_SQL = 0
                             Exit Function
                         End If
-                        tabDailyStock.Controls.Add(DailyStock)
                         tabDailyStock.Text = g_strSelectedReportTitle
                         DailyStock.Dock = DockStyle.Fill
-                        XtraTabControlMain.TabPages.Add(tabDailyStock)
-                        XtraTabControlMain.SelectedTabPageIndex = XtraTabControlMain.TabPages.IndexOf(tabDailyStock)
                     Else
                         XtraTabControlMain.SelectedTabPage = tabDailyStock
                         tabDailyStock.Controls.Clear()
                         Dim DailyStockNewTab = New XtraUserCtrlReportViewer("", m_strDailyStockFilterString, m_strStockSummaryFilterString, CDate(Format(CDate(updStartDate.Text.Trim), g_dateConst)), gLKGroup.Text.Trim, gLKGroup.EditValue.ToString.Trim, department)
+                        tabDailyStock.Controls.Add(DailyStockNewTab)
                         If Not DailyStockNewTab.g_IsRecordExist Then
+                            DailyStockNewTab.Dispose()
+                            tabDailyStock.Dispose()
                             GEN_SQL = 0
                             Exit Function
                         End If
                         DailyStockNewTab.Dock = DockStyle.Fill
-                        tabDailyStock.Controls.Add(DailyStockNewTab)
                     End If
                     Return 1
 

@@ -50,7 +50,9 @@ Namespace DevExpress.XtraLayout
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 
+        ''' <summary>Shows the items once the designer has filled the groups.</summary>
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            If m_root IsNot Nothing Then m_root.Attach(Me)
         End Sub
     End Class
 

@@ -36,27 +36,21 @@ Namespace DevExpress.XtraNavBar
 
     Public Class NavBarGroupCollection
         Inherits List(Of NavBarGroup)
-
-        Friend Owner As NavBarControl
-
-        Public Overloads Sub AddRange(ByVal groups As NavBarGroup())
-            MyBase.AddRange(groups)
-            Owner.ShowGroups()
-        End Sub
     End Class
 
     Public Class NavBarControl
         Inherits Panel
         Implements ISupportInitialize
 
-        Public ReadOnly Property Groups As New NavBarGroupCollection With {.Owner = Me}
+        Public ReadOnly Property Groups As New NavBarGroupCollection
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
         Public ReadOnly Property OptionsNavPane As New NavPaneOptions
         Public Property ActiveGroup As NavBarGroup
         Public Property ContentButtonHint As Object
         Public Property View As Object
 
-        Friend Sub ShowGroups()
+        ''' <summary>Shows each group's caption above its control container once the designer has set them.</summary>
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
             For Each group As NavBarGroup In Groups
                 Dim caption As New Label With {.Text = group.Caption, .Dock = DockStyle.Top, .Height = 24, .Font = New Font(Font, FontStyle.Bold), .TextAlign = ContentAlignment.MiddleLeft, .BackColor = SystemColors.ControlDark}
                 Controls.Add(caption)
@@ -68,9 +62,6 @@ Namespace DevExpress.XtraNavBar
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
 End Namespace
