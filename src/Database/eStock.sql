@@ -95,7 +95,7 @@ CREATE TABLE item_uom_matrix (
     item_id INT NOT NULL,
     uom_x NVARCHAR(10) NOT NULL,
     uom_y NVARCHAR(10) NOT NULL,
-    ratio DECIMAL(18,6) NOT NULL -- how many uom_y one uom_x is
+    ratio DECIMAL(18,6) NOT NULL -- how many uom_x one uom_y is
 )
 GO
 CREATE TABLE inventory (
