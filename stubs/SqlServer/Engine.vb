@@ -23,7 +23,7 @@ End Class
 Public Class Engine
     Public Const DateFormat As String = "yyyy-MM-dd HH:mm:ss.fff"
     Private Shared ReadOnly Day0 As New Date(1900, 1, 1)
-    Private Shared ReadOnly DateText As New Regex("^\d{4}-\d{2}-\d{2} \d{2}:\d{2}:\d{2}\.\d{3}$")
+    Private Shared ReadOnly DateText As New Regex("^\d{4}-\d{2}-\d{2} \d{2}:\d{2}:\d{2}(\.\d{1,3})?$")
     Private ReadOnly m_db As SqliteConnection
     Private ReadOnly m_procedures As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
 
@@ -151,12 +151,12 @@ Public Class Engine
 
     ''' <summary>The type SQL Server gives a column of the schema's declared type; Nothing for a computed column.</summary>
     Private Shared Function DeclaredType(ByVal name As String) As Type
-        If name = "" Then Return Nothing
+        If name = "" OrElse name = "BLOB" Then Return Nothing
         If name.StartsWith("BIGINT") Then Return GetType(Long)
         If name.Contains("INT") OrElse name = "BIT" Then Return GetType(Integer)
         If name.Contains("FLOAT") OrElse name.Contains("REAL") OrElse name.Contains("DEC") OrElse name.Contains("NUMERIC") OrElse name.Contains("MONEY") Then Return GetType(Double)
         If name.Contains("DATE") Then Return GetType(Date)
-        If name.Contains("IMAGE") OrElse name.Contains("BINARY") OrElse name = "BLOB" Then Return GetType(Byte())
+        If name.Contains("IMAGE") OrElse name.Contains("BINARY") Then Return GetType(Byte())
         Return GetType(String)
     End Function
 
