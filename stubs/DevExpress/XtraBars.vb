@@ -129,8 +129,8 @@ Namespace DevExpress.XtraBars
 
         ''' <summary>The bar as a tool strip: its items that are not Visibility Never, a separator where a group begins.</summary>
         Friend Function CreateStrip() As ToolStrip
-            Dim strip As ToolStrip = If(DockStyle = BarDockStyle.Bottom, New StatusStrip, New ToolStrip)
-            strip.Dock = System.Windows.Forms.DockStyle.Fill
+            Dim strip As ToolStrip = If(DockStyle = BarDockStyle.Bottom, New StatusStrip, New ToolStrip With {.LayoutStyle = ToolStripLayoutStyle.Flow})
+            strip.Dock = System.Windows.Forms.DockStyle.Top
             strip.GripStyle = ToolStripGripStyle.Hidden
             For Each link As LinkPersistInfo In LinksPersistInfo
                 If link.Item.Visibility = BarItemVisibility.Never Then Continue For
@@ -175,7 +175,10 @@ Namespace DevExpress.XtraBars
             For Each bar As Bar In Bars
                 Dim side As System.Windows.Forms.DockStyle = If(bar.DockStyle = BarDockStyle.Bottom, System.Windows.Forms.DockStyle.Bottom, System.Windows.Forms.DockStyle.Top)
                 Dim dock As BarDockControl = DockControls.Find(Function(d) d.Dock = side)
-                If dock IsNot Nothing Then dock.Controls.Add(bar.CreateStrip())
+                If dock Is Nothing Then Continue For
+                dock.AutoSize = True
+                dock.AutoSizeMode = AutoSizeMode.GrowAndShrink
+                dock.Controls.Add(bar.CreateStrip())
             Next
         End Sub
     End Class

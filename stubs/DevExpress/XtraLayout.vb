@@ -50,9 +50,12 @@ Namespace DevExpress.XtraLayout
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 
-        ''' <summary>Shows the items once the designer has filled the groups.</summary>
+        ''' <summary>Shows the items once the designer has filled the groups; a lone item fills the layout.</summary>
         Public Sub EndInit() Implements ISupportInitialize.EndInit
-            If m_root IsNot Nothing Then m_root.Attach(Me)
+            If m_root Is Nothing Then Return
+            m_root.Attach(Me)
+            Dim only As LayoutControlItem = If(m_root.Items.Count = 1, TryCast(m_root.Items(0), LayoutControlItem), Nothing)
+            If only IsNot Nothing AndAlso only.Control IsNot Nothing Then only.Control.Dock = DockStyle.Fill
         End Sub
     End Class
 

@@ -108,8 +108,16 @@ Namespace DevExpress.XtraReports.UI
         End Sub
     End Class
 
+    ''' <summary>A multiline label grows to fit its lines; what lies below it in the band moves down.</summary>
     Public Class XRLabel
         Inherits XRControl
+
+        Friend Function NeededHeight(ByVal row As DataRow, ByVal report As XtraReport) As Single
+            If Not Multiline Then Return Size.Height
+            Dim f As Font = If(Font, report.Font)
+            Dim lines As Integer = TextFor(row).TrimEnd().Split(ControlChars.Lf).Length
+            Return Math.Max(Size.Height, lines * f.SizeInPoints * 115 / 72 + Padding.Top + Padding.Bottom)
+        End Function
     End Class
 
     Public Class XRTableCell
@@ -248,9 +256,30 @@ Namespace DevExpress.XtraReports.UI
             End Get
         End Property
 
+        ''' <summary>Each control's place in the band for this row, and the band's height with grown labels.</summary>
+        Private Function LayOut(ByVal band As Band, ByVal row As DataRow, ByRef height As Single) As List(Of KeyValuePair(Of XRControl, RectangleF))
+            Dim places As New List(Of KeyValuePair(Of XRControl, RectangleF))
+            Dim grown As New List(Of KeyValuePair(Of Single, Single))
+            height = band.Height
+            For Each control As XRControl In band.Controls.OrderBy(Function(c) c.Location.Y)
+                Dim shift As Single = grown.Where(Function(g) control.Location.Y >= g.Key).Sum(Function(g) g.Value)
+                Dim h As Single = If(TypeOf control Is XRLabel, CType(control, XRLabel).NeededHeight(row, Me), control.Size.Height)
+                If h > control.Size.Height Then grown.Add(New KeyValuePair(Of Single, Single)(control.Location.Y + control.Size.Height, h - control.Size.Height))
+                places.Add(New KeyValuePair(Of XRControl, RectangleF)(control, New RectangleF(Margins.Left + control.Location.X, control.Location.Y + shift, control.Size.Width, h)))
+                height = Math.Max(height, control.Location.Y + shift + h)
+            Next
+            Return places
+        End Function
+
+        Private Function BandHeight(ByVal band As Band, ByVal row As DataRow) As Single
+            Dim height As Single
+            LayOut(band, row, height)
+            Return height
+        End Function
+
         Private Sub RenderBand(ByVal band As Band, ByVal page As Page, ByVal top As Single, ByVal row As DataRow)
-            For Each control As XRControl In band.Controls
-                control.Render(page, New RectangleF(Margins.Left + control.Location.X, top + control.Location.Y, control.Size.Width, control.Size.Height), row, Me)
+            For Each place In LayOut(band, row, Nothing)
+                place.Key.Render(page, New RectangleF(place.Value.X, top + place.Value.Y, place.Value.Width, place.Value.Height), row, Me)
             Next
         End Sub
 
@@ -275,14 +304,15 @@ Namespace DevExpress.XtraReports.UI
                                         y = Margins.Top
                                         If pageHeader IsNot Nothing Then
                                             RenderBand(pageHeader, page, y, rows.FirstOrDefault())
-                                            y += pageHeader.Height
+                                            y += BandHeight(pageHeader, rows.FirstOrDefault())
                                         End If
                                     End Sub
             Dim place As Action(Of Band, DataRow) = Sub(band, row)
                                                         If band Is Nothing Then Return
-                                                        If y + band.Height > bottom AndAlso y > Margins.Top + If(pageHeader Is Nothing, 0, pageHeader.Height) Then newPage()
+                                                        Dim height As Single = BandHeight(band, row)
+                                                        If y + height > bottom AndAlso y > Margins.Top + If(pageHeader Is Nothing, 0, pageHeader.Height) Then newPage()
                                                         RenderBand(band, page, y, row)
-                                                        y += band.Height
+                                                        y += height
                                                     End Sub
             ' The report header comes first on the first page, above the page header.
             page = New Page With {.Size = size}
@@ -291,11 +321,11 @@ Namespace DevExpress.XtraReports.UI
             Dim reportHeader As Band = BandOf(Of ReportHeaderBand)()
             If reportHeader IsNot Nothing Then
                 RenderBand(reportHeader, page, y, rows.FirstOrDefault())
-                y += reportHeader.Height
+                y += BandHeight(reportHeader, rows.FirstOrDefault())
             End If
             If pageHeader IsNot Nothing Then
                 RenderBand(pageHeader, page, y, rows.FirstOrDefault())
-                y += pageHeader.Height
+                y += BandHeight(pageHeader, rows.FirstOrDefault())
             End If
             Dim detail As Band = BandOf(Of DetailBand)()
             For Each row As DataRow In rows

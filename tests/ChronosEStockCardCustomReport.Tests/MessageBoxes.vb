@@ -1,0 +1,23 @@
+''' <summary>Runs an action that may show a message box, closes the box and tells its caption and text.</summary>
+Public Module MessageBoxes
+    Public Function Shown(ByVal action As Action) As String
+        Dim seen As String = Nothing
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub(s As Object, e As EventArgs)
+                                   For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                       If open.GetType().Name.Contains("MessageBox") Then
+                                           Dim text As Reflection.FieldInfo = open.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                           seen = open.Text & ": " & CStr(text.GetValue(open))
+                                           open.Close()
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+        Try
+            action()
+        Finally
+            timer.Dispose()
+        End Try
+        Return seen
+    End Function
+End Module
