@@ -119,9 +119,11 @@ Namespace DevExpress.XtraPrinting
                 Dim status As New StatusStrip
                 Dim pageLabel As New ToolStripStatusLabel With {.Spring = True, .TextAlign = ContentAlignment.MiddleLeft}
                 status.Items.Add(pageLabel)
-                For Each command As PrintingSystemCommand In {PrintingSystemCommand.ShowFirstPage, PrintingSystemCommand.ShowPrevPage, PrintingSystemCommand.ShowNextPage, PrintingSystemCommand.ShowLastPage, PrintingSystemCommand.ZoomIn, PrintingSystemCommand.ZoomOut}
-                    Dim c As PrintingSystemCommand = command
-                    bar.Items.Add(New ToolStripButton(c.ToString(), Nothing, Sub(s As Object, e As EventArgs) view.ExecCommand(c)))
+                Dim captions() As String = {"First Page", "Previous Page", "Next Page", "Last Page", "Zoom In", "Zoom Out"}
+                Dim commands() As PrintingSystemCommand = {PrintingSystemCommand.ShowFirstPage, PrintingSystemCommand.ShowPrevPage, PrintingSystemCommand.ShowNextPage, PrintingSystemCommand.ShowLastPage, PrintingSystemCommand.ZoomIn, PrintingSystemCommand.ZoomOut}
+                For i As Integer = 0 To commands.Length - 1
+                    Dim c As PrintingSystemCommand = commands(i)
+                    bar.Items.Add(New ToolStripButton(captions(i), Nothing, Sub(s As Object, e As EventArgs) view.ExecCommand(c)))
                 Next
                 Dim orientation As New ToolStripButton("Landscape") With {.CheckOnClick = True, .Checked = Landscape}
                 AddHandler orientation.CheckedChanged, Sub(s As Object, e As EventArgs)
@@ -130,6 +132,7 @@ Namespace DevExpress.XtraPrinting
                                                        End Sub
                 bar.Items.Add(New ToolStripSeparator)
                 bar.Items.Add(orientation)
+                bar.Items.Add(New ToolStripButton("Close", Nothing, Sub(s As Object, e As EventArgs) form.Close()))
                 AddHandler view.StateChanged, Sub(s As Object, e As EventArgs) pageLabel.Text = String.Format("Page {0} of {1}    Zoom Factor: {2}%", view.SelectedPageIndex + 1, view.PageCount, Math.Round(view.Zoom * 100))
                 form.Controls.Add(view)
                 form.Controls.Add(bar)

@@ -28,15 +28,16 @@ Public Class Database
         g_sqlConn.Open()
     End Sub
 
-    ''' <summary>Runs a statement with parameters named @p0, @p1, ... in order.</summary>
-    Public Shared Sub Run(ByVal sql As String, ParamArray values As Object())
+    ''' <summary>Runs a statement with parameters named @p0, @p1, ... in order; gives the first value it returns.</summary>
+    Public Shared Function Run(ByVal sql As String, ParamArray values As Object()) As Object
+        If g_sqlConn.State <> ConnectionState.Open Then g_sqlConn.Open()
         Using cmd As New SqlCommand(sql, g_sqlConn)
             For i As Integer = 0 To values.Length - 1
                 cmd.Parameters.AddWithValue("@p" & i, If(values(i), DBNull.Value))
             Next
-            cmd.ExecuteNonQuery()
+            Return cmd.ExecuteScalar()
         End Using
-    End Sub
+    End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         g_sqlConn.Close()

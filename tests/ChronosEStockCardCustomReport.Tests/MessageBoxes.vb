@@ -1,4 +1,4 @@
-''' <summary>Runs an action that may show a message box, closes the box and tells its caption and text.</summary>
+''' <summary>Runs an action that may show message boxes, closes them and tells the first one's caption and text.</summary>
 Public Module MessageBoxes
     Public Function Shown(ByVal action As Action) As String
         Dim seen As String = Nothing
@@ -7,7 +7,7 @@ Public Module MessageBoxes
                                    For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
                                        If open.GetType().Name.Contains("MessageBox") Then
                                            Dim text As Reflection.FieldInfo = open.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                                           seen = open.Text & ": " & CStr(text.GetValue(open))
+                                           If seen Is Nothing Then seen = open.Text & ": " & CStr(text.GetValue(open))
                                            open.Close()
                                        End If
                                    Next

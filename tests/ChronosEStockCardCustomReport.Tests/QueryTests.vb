@@ -78,7 +78,7 @@ Public Class QueryTests
     <Fact>
     Public Sub CurrentInventoryCbmAndCustomerFilter()
         Database.Run("insert into item_master (company_id, item_code, item_desc, status_id) values (@p0, @p1, @p2, @p3)", 16, "CI-1", "Crate", 1)
-        Dim id As Integer = CInt(New SqlClient.SqlCommand("select id from item_master where item_code = 'CI-1'", g_sqlConn).ExecuteScalar())
+        Dim id As Integer = CInt(Database.Run("select id from item_master where item_code = @p0", "CI-1"))
         Database.Run("insert into item_uom_matrix (item_id, uom_x, uom_y, ratio) values (@p0, @p1, @p2, @p3)", id, "CBM", "CTN", 0.5)
         For Each s In {New With {.Sn = "CI-S1", .Cust = "Inv Cust", .Qty = 4}, New With {.Sn = "CI-S2", .Cust = "", .Qty = 6}}
             Database.Run("insert into stock (company_id, serial_no, item_code, item_desc, lot_no, cust_name, uom, qty) values (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7)", 16, s.Sn, "CI-1", "Crate", "LOT-" & s.Sn, s.Cust, "CTN", s.Qty)
@@ -94,7 +94,7 @@ Public Class QueryTests
     <Fact>
     Public Sub InventoryHistoryGivesTheBalanceAsOfTheDate()
         Database.Run("insert into item_master (company_id, item_code, item_desc, item_type, uom, status_id) values (@p0, @p1, @p2, @p3, @p4, @p5)", 17, "IH-1", "Hist", "INVENTORY", "CTN", 1)
-        Dim id As Integer = CInt(New SqlClient.SqlCommand("select id from item_master where item_code = 'IH-1'", g_sqlConn).ExecuteScalar())
+        Dim id As Integer = CInt(Database.Run("select id from item_master where item_code = @p0", "IH-1"))
         Database.Run("insert into item_sub (item_id) values (@p0)", id)
         Database.Run("insert into inventory (company_id, item_code, uom) values (@p0, @p1, @p2)", 17, "IH-1", "CTN")
         Database.Run("insert into stock (company_id, serial_no, item_code, qty, reserve_qty) values (@p0, @p1, @p2, @p3, @p4)", 17, "IH-S", "IH-1", 9, 2)
