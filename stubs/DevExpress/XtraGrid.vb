@@ -55,7 +55,7 @@ Namespace DevExpress.XtraGrid.Columns
                 Return View.Columns.IndexOf(Me)
             End Get
             Set(ByVal value As Integer)
-                If Bound IsNot Nothing AndAlso value >= 0 AndAlso value < Bound.DataGridView.Columns.Count Then Bound.DisplayIndex = value
+                If Bound IsNot Nothing AndAlso value >= 0 AndAlso value < Bound.DataGridView.Columns.Count Then View.GridControl.MoveColumn(Me, value)
             End Set
         End Property
 
@@ -257,7 +257,17 @@ Namespace DevExpress.XtraGrid.Views.Grid
             doc.Save(stream)
         End Sub
 
+        ''' <summary>Applies a saved layout; it is no change of the user's, so it raises no column events.</summary>
         Public Sub RestoreLayoutFromStream(ByVal stream As Stream)
+            If GridControl IsNot Nothing Then GridControl.Quiet = True
+            Try
+                ApplyLayout(stream)
+            Finally
+                If GridControl IsNot Nothing Then GridControl.Quiet = False
+            End Try
+        End Sub
+
+        Private Sub ApplyLayout(ByVal stream As Stream)
             Dim doc As New XmlDocument
             doc.Load(stream)
             Dim saved As New List(Of KeyValuePair(Of Integer, GridColumn))
@@ -288,7 +298,8 @@ Namespace DevExpress.XtraGrid
         Friend ReadOnly Footer As New Panel With {.Dock = DockStyle.Bottom, .Height = 22, .Visible = False}
         Private m_dataSource As Object
         Private m_mainView As GridView
-        Private m_building As Boolean
+        Friend Quiet As Boolean
+        Private m_dropPending As Boolean
         Public ReadOnly Property ViewCollection As New ViewCollection
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
 
@@ -336,14 +347,14 @@ Namespace DevExpress.XtraGrid
         End Property
 
         Friend Sub BuildColumns()
-            m_building = True
+            Quiet = True
             Grid.Columns.Clear()
             For Each col As GridColumn In m_mainView.Columns
                 Dim shown As New DataGridViewTextBoxColumn With {.DataPropertyName = col.FieldName, .HeaderText = col.Caption, .Name = col.FieldName, .Tag = col, .Visible = col.Visible, .SortMode = DataGridViewColumnSortMode.Automatic}
                 Grid.Columns.Add(shown)
                 col.Bound = shown
             Next
-            m_building = False
+            Quiet = False
             ApplyView()
         End Sub
 
@@ -360,11 +371,28 @@ Namespace DevExpress.XtraGrid
             Footer.Invalidate()
         End Sub
 
+        ''' <summary>Puts a column at a position; the others keep their order around it.</summary>
+        Friend Sub MoveColumn(ByVal column As GridColumn, ByVal position As Integer)
+            Dim order As List(Of DataGridViewColumn) = Grid.Columns.Cast(Of DataGridViewColumn).OrderBy(Function(c) c.DisplayIndex).ToList()
+            order.Remove(column.Bound)
+            order.Insert(position, column.Bound)
+            Quiet = True
+            Grid.Columns.Clear()
+            Grid.Columns.AddRange(order.ToArray())
+            Quiet = False
+        End Sub
+
         Private Sub ColumnChanged(ByVal shown As DataGridViewColumn, ByVal moved As Boolean)
             Footer.Invalidate()
-            If m_building OrElse Not TypeOf shown.Tag Is GridColumn Then Return
+            If Quiet OrElse Not TypeOf shown.Tag Is GridColumn Then Return
             If moved Then
-                m_mainView.OnDragObjectDrop(CType(shown.Tag, GridColumn))
+                ' A move shifts several columns one by one; the drop is told once they all stand.
+                If m_dropPending Then Return
+                m_dropPending = True
+                BeginInvoke(New Action(Sub()
+                                           m_dropPending = False
+                                           m_mainView.OnDragObjectDrop(CType(shown.Tag, GridColumn))
+                                       End Sub))
             Else
                 m_mainView.OnColumnWidthChanged(CType(shown.Tag, GridColumn))
             End If

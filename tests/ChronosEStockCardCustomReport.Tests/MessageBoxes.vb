@@ -20,4 +20,26 @@ Public Module MessageBoxes
         End Try
         Return seen
     End Function
+
+    ''' <summary>Runs an action that opens a modal window with the title given, hands the window to
+    ''' inspect, then closes it.</summary>
+    Public Sub WhileOpen(ByVal title As String, ByVal action As Action, ByVal inspect As Action(Of Form))
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub(s As Object, e As EventArgs)
+                                   Dim open As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text = title AndAlso f.Visible)
+                                   If open Is Nothing Then Return
+                                   timer.Stop()
+                                   Try
+                                       inspect(open)
+                                   Finally
+                                       open.Close()
+                                   End Try
+                               End Sub
+        timer.Start()
+        Try
+            action()
+        Finally
+            timer.Dispose()
+        End Try
+    End Sub
 End Module
