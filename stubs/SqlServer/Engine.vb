@@ -188,12 +188,14 @@ Public Class Engine
 
     ''' <summary>Rewrites one T-SQL statement into SQLite's forms, keeping SQL Server's meaning.</summary>
     Public Shared Function Rewrite(ByVal sql As String) As String
-        ' String literals holding a date in the module's forms become the stored date form.
-        sql = Regex.Replace(sql, "'(\d{4})[/-](\d{1,2})[/-](\d{1,2})'|'(\d{1,2})/(\d{1,2})/(\d{4})'",
+        ' String literals holding a date (and time) in the module's and the scripts' forms become the
+        ' one stored form, so that dates compare and sort as text.
+        sql = Regex.Replace(sql, "'(?:(\d{4})[/-](\d{1,2})[/-](\d{1,2})|(\d{1,2})/(\d{1,2})/(\d{4}))(?: (\d{1,2}):(\d{2})(?::(\d{2})(?:\.(\d{1,3}))?)?)?'",
                             Function(m)
                                 Dim d As Date = If(m.Groups(1).Success,
                                                    New Date(CInt(m.Groups(1).Value), CInt(m.Groups(2).Value), CInt(m.Groups(3).Value)),
                                                    New Date(CInt(m.Groups(6).Value), CInt(m.Groups(4).Value), CInt(m.Groups(5).Value)))
+                                If m.Groups(7).Success Then d = d.Add(New TimeSpan(0, CInt(m.Groups(7).Value), CInt(m.Groups(8).Value), If(m.Groups(9).Success, CInt(m.Groups(9).Value), 0), If(m.Groups(10).Success, CInt(m.Groups(10).Value.PadRight(3, "0"c)), 0)))
                                 Return "'" & d.ToString(DateFormat, CultureInfo.InvariantCulture) & "'"
                             End Function)
         sql = Regex.Replace(sql, "\bisnull\s*\(", "ifnull(", RegexOptions.IgnoreCase)
