@@ -58,7 +58,7 @@ Public Class GridTests
             Dim texts As List(Of String) = page.Bricks.Select(Function(b) b.Text).ToList()
             Assert.Contains(getCompanyInfo("42"), texts)
             Assert.Contains("Inventory History Summary Report", texts)
-            Assert.Contains("Page 1 of 1", texts.Select(Function(t) t.Replace("Page ", "Page ")))
+            Assert.Contains("Page 1 of 1", texts)
             Assert.Contains(texts, Function(t) t.StartsWith("Printed at" & Today.ToShortDateString()) AndAlso t.EndsWith(" by tester"))
             Assert.Contains("1,234.50", texts)
             Assert.Equal(850.0F, page.Size.Width)
