@@ -27,14 +27,18 @@ Namespace DevExpress.XtraPrinting
             Return text.Replace("[Page # of Pages #]", pageNo & " of " & pageCount).Replace("[Date Printed]", Today.ToShortDateString()).Replace("[Time Printed]", Now.ToShortTimeString())
         End Function
 
+        ''' <summary>The image an area's "[Image n]" names; Nothing for other text or an image not added.</summary>
+        Private Function ImageOf(ByVal text As String) As Image
+            Dim index As Integer
+            If text Is Nothing OrElse Not text.StartsWith("[Image ") OrElse Not Integer.TryParse(text.Substring(7).TrimEnd("]"c), index) OrElse index >= Images.Count Then Return Nothing
+            Return Images(index)
+        End Function
+
         Private Function AreaHeight(ByVal area As PageArea) As Single
             If area Is Nothing OrElse area.Content.Count = 0 Then Return 0
             Dim lines As Integer = area.Content.Max(Function(c) If(c Is Nothing, 1, c.Split(ControlChars.Lf).Length))
             Dim height As Single = lines * 16 + 8
-            For Each c As String In area.Content
-                Dim index As Integer
-                If c IsNot Nothing AndAlso c.StartsWith("[Image ") AndAlso Integer.TryParse(c.Substring(7).TrimEnd("]"c), index) AndAlso index < Images.Count AndAlso Images(index) IsNot Nothing Then height = Math.Max(height, 80)
-            Next
+            If area.Content.Any(Function(c) ImageOf(c) IsNot Nothing) Then height = Math.Max(height, 80)
             Return height
         End Function
 
@@ -46,14 +50,11 @@ Namespace DevExpress.XtraPrinting
             For i As Integer = 0 To Math.Min(area.Content.Count, 3) - 1
                 Dim rect As New RectangleF(Margins.Left + i * width, top, width, height)
                 Dim text As String = If(area.Content(i), "")
-                Dim index As Integer
-                If text.StartsWith("[Image ") AndAlso Integer.TryParse(text.Substring(7).TrimEnd("]"c), index) Then
-                    If index < Images.Count AndAlso Images(index) IsNot Nothing Then
-                        Dim img As Image = Images(index)
-                        Dim scale As Single = Math.Min(width / img.Width, height / img.Height)
-                        page.Bricks.Add(New Brick With {.Image = img, .Rect = New RectangleF(rect.Right - img.Width * scale, top, img.Width * scale, img.Height * scale)})
-                    End If
-                Else
+                Dim img As Image = ImageOf(text)
+                If img IsNot Nothing Then
+                    Dim scale As Single = Math.Min(width / img.Width, height / img.Height)
+                    page.Bricks.Add(New Brick With {.Image = img, .Rect = New RectangleF(rect.Right - img.Width * scale, top, img.Width * scale, img.Height * scale)})
+                ElseIf Not text.StartsWith("[Image ") Then
                     page.Bricks.Add(New Brick With {.Rect = rect, .Text = Fill(text, pageNo, pageCount), .Alignment = aligns(i), .Font = New Font("Tahoma", 8)})
                 End If
             Next

@@ -259,12 +259,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         ''' <summary>Applies a saved layout; it is no change of the user's, so it raises no column events.</summary>
         Public Sub RestoreLayoutFromStream(ByVal stream As Stream)
-            If GridControl IsNot Nothing Then GridControl.Quiet = True
-            Try
+            If GridControl Is Nothing Then
                 ApplyLayout(stream)
-            Finally
-                If GridControl IsNot Nothing Then GridControl.Quiet = False
-            End Try
+            Else
+                GridControl.Quietly(Sub() ApplyLayout(stream))
+            End If
         End Sub
 
         Private Sub ApplyLayout(ByVal stream As Stream)
@@ -298,7 +297,7 @@ Namespace DevExpress.XtraGrid
         Friend ReadOnly Footer As New Panel With {.Dock = DockStyle.Bottom, .Height = 22, .Visible = False}
         Private m_dataSource As Object
         Private m_mainView As GridView
-        Friend Quiet As Boolean
+        Private m_quiet As Boolean
         Private m_dropPending As Boolean
         Public ReadOnly Property ViewCollection As New ViewCollection
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
@@ -346,15 +345,26 @@ Namespace DevExpress.XtraGrid
             End Get
         End Property
 
+        ''' <summary>Runs a change of the code's own, raising no column events, however deeply nested.</summary>
+        Friend Sub Quietly(ByVal change As Action)
+            Dim was As Boolean = m_quiet
+            m_quiet = True
+            Try
+                change()
+            Finally
+                m_quiet = was
+            End Try
+        End Sub
+
         Friend Sub BuildColumns()
-            Quiet = True
-            Grid.Columns.Clear()
-            For Each col As GridColumn In m_mainView.Columns
-                Dim shown As New DataGridViewTextBoxColumn With {.DataPropertyName = col.FieldName, .HeaderText = col.Caption, .Name = col.FieldName, .Tag = col, .Visible = col.Visible, .SortMode = DataGridViewColumnSortMode.Automatic}
-                Grid.Columns.Add(shown)
-                col.Bound = shown
-            Next
-            Quiet = False
+            Quietly(Sub()
+                        Grid.Columns.Clear()
+                        For Each col As GridColumn In m_mainView.Columns
+                            Dim shown As New DataGridViewTextBoxColumn With {.DataPropertyName = col.FieldName, .HeaderText = col.Caption, .Name = col.FieldName, .Tag = col, .Visible = col.Visible, .SortMode = DataGridViewColumnSortMode.Automatic}
+                            Grid.Columns.Add(shown)
+                            col.Bound = shown
+                        Next
+                    End Sub)
             ApplyView()
         End Sub
 
@@ -376,15 +386,15 @@ Namespace DevExpress.XtraGrid
             Dim order As List(Of DataGridViewColumn) = Grid.Columns.Cast(Of DataGridViewColumn).OrderBy(Function(c) c.DisplayIndex).ToList()
             order.Remove(column.Bound)
             order.Insert(position, column.Bound)
-            Quiet = True
-            Grid.Columns.Clear()
-            Grid.Columns.AddRange(order.ToArray())
-            Quiet = False
+            Quietly(Sub()
+                        Grid.Columns.Clear()
+                        Grid.Columns.AddRange(order.ToArray())
+                    End Sub)
         End Sub
 
         Private Sub ColumnChanged(ByVal shown As DataGridViewColumn, ByVal moved As Boolean)
             Footer.Invalidate()
-            If Quiet OrElse Not TypeOf shown.Tag Is GridColumn Then Return
+            If m_quiet OrElse Not TypeOf shown.Tag Is GridColumn Then Return
             If moved Then
                 ' A move shifts several columns one by one; the drop is told once they all stand.
                 If m_dropPending Then Return

@@ -298,35 +298,28 @@ Namespace DevExpress.XtraReports.UI
             Dim rows As List(Of DataRow) = Me.Rows
             Dim lastRow As DataRow = rows.LastOrDefault()
 
+            Dim reportHeader As Band = BandOf(Of ReportHeaderBand)()
+            Dim bodyTop As Single
+            ' A new page starts with the page header; the first one has the report header above it.
             Dim newPage As Action = Sub()
                                         page = New Page With {.Size = size}
                                         pages.Add(page)
                                         y = Margins.Top
-                                        If pageHeader IsNot Nothing Then
-                                            RenderBand(pageHeader, page, y, rows.FirstOrDefault())
-                                            y += BandHeight(pageHeader, rows.FirstOrDefault())
-                                        End If
+                                        For Each band As Band In {If(pages.Count = 1, reportHeader, Nothing), pageHeader}
+                                            If band Is Nothing Then Continue For
+                                            RenderBand(band, page, y, rows.FirstOrDefault())
+                                            y += BandHeight(band, rows.FirstOrDefault())
+                                        Next
+                                        bodyTop = y
                                     End Sub
             Dim place As Action(Of Band, DataRow) = Sub(band, row)
                                                         If band Is Nothing Then Return
                                                         Dim height As Single = BandHeight(band, row)
-                                                        If y + height > bottom AndAlso y > Margins.Top + If(pageHeader Is Nothing, 0, pageHeader.Height) Then newPage()
+                                                        If y + height > bottom AndAlso y > bodyTop Then newPage()
                                                         RenderBand(band, page, y, row)
                                                         y += height
                                                     End Sub
-            ' The report header comes first on the first page, above the page header.
-            page = New Page With {.Size = size}
-            pages.Add(page)
-            y = Margins.Top
-            Dim reportHeader As Band = BandOf(Of ReportHeaderBand)()
-            If reportHeader IsNot Nothing Then
-                RenderBand(reportHeader, page, y, rows.FirstOrDefault())
-                y += BandHeight(reportHeader, rows.FirstOrDefault())
-            End If
-            If pageHeader IsNot Nothing Then
-                RenderBand(pageHeader, page, y, rows.FirstOrDefault())
-                y += BandHeight(pageHeader, rows.FirstOrDefault())
-            End If
+            newPage()
             Dim detail As Band = BandOf(Of DetailBand)()
             For Each row As DataRow In rows
                 place(detail, row)

@@ -265,22 +265,14 @@ Public Class TdsSession
             values.Add(New KeyValuePair(Of String, Object)(paramName, ReadParameter(r)))
         End While
         Try
-            Dim results As List(Of StatementResult)
-            If name.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase) Then
-                Dim parameters As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
-                For Each p In values.Skip(2)
-                    parameters(p.Key) = p.Value
-                Next
-                results = m_engine.Execute(CStr(values(0).Value), parameters)
-            ElseIf m_engine.HasProcedure(name) Then
-                Dim parameters As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
-                For Each p In values
-                    parameters(p.Key) = p.Value
-                Next
-                results = m_engine.CallProcedure(name, parameters)
-            Else
-                Throw New InvalidOperationException("Could not find stored procedure '" & name & "'.")
-            End If
+            ' sp_executesql's first two parameters are the statement and its declarations.
+            Dim direct As Boolean = name.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase)
+            If Not direct AndAlso Not m_engine.HasProcedure(name) Then Throw New InvalidOperationException("Could not find stored procedure '" & name & "'.")
+            Dim parameters As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
+            For Each p In values.Skip(If(direct, 2, 0))
+                parameters(p.Key) = p.Value
+            Next
+            Dim results As List(Of StatementResult) = If(direct, m_engine.Execute(CStr(values(0).Value), parameters), m_engine.CallProcedure(name, parameters))
             WriteResults(w, results, &HFF, False)
             w.Write(CByte(&H79))
             w.Write(0)
