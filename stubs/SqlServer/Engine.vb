@@ -149,9 +149,10 @@ Public Class Engine
         Return result
     End Function
 
-    ''' <summary>The type SQL Server gives a column of the schema's declared type; Nothing for a computed column.</summary>
+    ''' <summary>The type SQL Server gives a column of the schema's declared type; Nothing for a computed column,
+    ''' which SQLite names by its first value's storage class (TEXT, or BLOB for a null; the schema declares neither).</summary>
     Private Shared Function DeclaredType(ByVal name As String) As Type
-        If name = "" OrElse name = "BLOB" Then Return Nothing
+        If name = "" OrElse name = "BLOB" OrElse name = "TEXT" Then Return Nothing
         If name.StartsWith("BIGINT") Then Return GetType(Long)
         If name.Contains("INT") OrElse name = "BIT" Then Return GetType(Integer)
         If name.Contains("FLOAT") OrElse name.Contains("REAL") OrElse name.Contains("DEC") OrElse name.Contains("NUMERIC") OrElse name.Contains("MONEY") Then Return GetType(Double)

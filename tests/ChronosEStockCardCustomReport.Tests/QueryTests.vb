@@ -72,7 +72,7 @@ Public Class QueryTests
         Dim table As DataTable = New clsReport().GetItemDaysInStore(15, filter).Tables("item_days_in_store")
         Assert.Equal(2, table.Rows.Count)
         Assert.Equal(10, CInt(table.Rows(0)("Day(s) in Store")))
-        Assert.Equal(New Date(2026, 3, 1, 8, 0, 0), CDate(table.Rows(0)("IN Date")))
+        Assert.Equal(New Date(2026, 3, 1, 8, 0, 0), Assert.IsType(Of Date)(table.Rows(0)("IN Date")))
     End Sub
 
     <Fact>
