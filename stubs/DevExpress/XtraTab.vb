@@ -53,7 +53,7 @@ Namespace DevExpress.XtraTab
         Implements ISupportInitialize
 
         Private ReadOnly m_tabs As New TabControl With {.Dock = DockStyle.Fill}
-        Private ReadOnly m_close As New Button With {.Text = "X", .Size = New Size(20, 20), .Anchor = AnchorStyles.Top Or AnchorStyles.Right, .FlatStyle = FlatStyle.Flat, .TabStop = False}
+        Private ReadOnly m_close As New Button With {.Text = "X", .Size = New Size(20, 20), .FlatStyle = FlatStyle.Flat, .TabStop = False}
         Private m_headerButtons As TabButtons = TabButtons.Default
         Public ReadOnly Property TabPages As XtraTabPageCollection
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
@@ -66,7 +66,8 @@ Namespace DevExpress.XtraTab
             m_close.BringToFront()
             m_close.Visible = False
             AddHandler m_close.Click, Sub(sender As Object, e As EventArgs) RaiseEvent CloseButtonClick(Me, EventArgs.Empty)
-            AddHandler Resize, Sub(sender As Object, e As EventArgs) m_close.Location = New Point(Width - m_close.Width - 2, 1)
+            ' The button stands at the top right of the tab strip, placed anew at every layout (a resize or a scaling).
+            AddHandler Layout, Sub(sender As Object, e As LayoutEventArgs) m_close.Location = New Point(Width - m_close.Width - 2, 1)
         End Sub
 
         Public Property HeaderButtons As TabButtons
