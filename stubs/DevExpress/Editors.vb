@@ -204,11 +204,16 @@ Namespace DevExpress.XtraEditors
         Friend Sub FillRows()
             m_filling = True
             Items.Clear()
+            ' The list opens as wide as its widest row, and no narrower than the field.
+            Dim widest As Integer = 0
             If Properties.Table IsNot Nothing Then
                 For Each row As DataRow In Properties.Table.Rows
-                    If row.RowState <> DataRowState.Deleted Then Items.Add(row)
+                    If row.RowState = DataRowState.Deleted Then Continue For
+                    Items.Add(row)
+                    widest = Math.Max(widest, TextRenderer.MeasureText(ListLine(row), Font).Width)
                 Next
             End If
+            DropDownWidth = Math.Max(Width, widest + SystemInformation.VerticalScrollBarWidth + 8)
             m_filling = False
             SelectRow()
         End Sub
@@ -237,11 +242,14 @@ Namespace DevExpress.XtraEditors
             ElseIf (e.State And DrawItemState.ComboBoxEdit) = DrawItemState.ComboBoxEdit Then
                 line = Properties.RowText(CType(Items(e.Index), DataRow))
             Else
-                Dim row As DataRow = CType(Items(e.Index), DataRow)
-                line = String.Join("  |  ", Properties.View.Columns.Where(Function(c) c.Visible AndAlso row.Table.Columns.Contains(c.FieldName)).Select(Function(c) Convert.ToString(row(c.FieldName))).ToArray())
+                line = ListLine(CType(Items(e.Index), DataRow))
             End If
-            TextRenderer.DrawText(e.Graphics, line, e.Font, e.Bounds, e.ForeColor, TextFormatFlags.Left Or TextFormatFlags.VerticalCenter)
+            TextRenderer.DrawText(e.Graphics, line, e.Font, e.Bounds, e.ForeColor, TextFormatFlags.Left Or TextFormatFlags.VerticalCenter Or TextFormatFlags.SingleLine)
             MyBase.OnDrawItem(e)
         End Sub
+
+        Private Function ListLine(ByVal row As DataRow) As String
+            Return String.Join("  |  ", Properties.View.Columns.Where(Function(c) c.Visible AndAlso row.Table.Columns.Contains(c.FieldName)).Select(Function(c) Convert.ToString(row(c.FieldName))).ToArray())
+        End Function
     End Class
 End Namespace
