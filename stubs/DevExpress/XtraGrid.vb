@@ -289,11 +289,50 @@ Namespace DevExpress.XtraGrid
         Inherits List(Of BaseView)
     End Class
 
+    ''' <summary>The grid a GridControl shows its rows in. A column header dragged and released over another
+    ''' header tells ColumnDropped with that header's place, and sorts nothing; a plain click on a header sorts.</summary>
+    Friend Class ColumnGrid
+        Inherits DataGridView
+
+        Private m_pressed As DataGridViewColumn
+        Private m_pressedAt As Point
+        Private m_dragging As Boolean
+        Public Event ColumnDropped(ByVal column As DataGridViewColumn, ByVal position As Integer)
+
+        Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+            Dim hit As HitTestInfo = HitTest(e.X, e.Y)
+            m_dragging = False
+            m_pressedAt = e.Location
+            ' The split cursor marks a column border, where a press resizes the column instead.
+            m_pressed = If(e.Button = MouseButtons.Left AndAlso hit.Type = DataGridViewHitTestType.ColumnHeader AndAlso Cursor <> Cursors.VSplit, Columns(hit.ColumnIndex), Nothing)
+            MyBase.OnMouseDown(e)
+        End Sub
+
+        Protected Overrides Sub OnMouseMove(ByVal e As MouseEventArgs)
+            If m_pressed IsNot Nothing AndAlso Math.Abs(e.X - m_pressedAt.X) > SystemInformation.DragSize.Width Then m_dragging = True
+            MyBase.OnMouseMove(e)
+        End Sub
+
+        Protected Overrides Sub OnMouseUp(ByVal e As MouseEventArgs)
+            Dim dragged As DataGridViewColumn = If(m_dragging, m_pressed, Nothing)
+            m_pressed = Nothing
+            MyBase.OnMouseUp(e)
+            Dim hit As HitTestInfo = HitTest(e.X, e.Y)
+            If dragged Is Nothing OrElse hit.Type <> DataGridViewHitTestType.ColumnHeader OrElse hit.ColumnIndex = dragged.Index Then Return
+            RaiseEvent ColumnDropped(dragged, Columns(hit.ColumnIndex).DisplayIndex)
+        End Sub
+
+        ' A release that ends a drag is no click on a header: it sorts nothing.
+        Protected Overrides Sub OnColumnHeaderMouseClick(ByVal e As DataGridViewCellMouseEventArgs)
+            If Not m_dragging Then MyBase.OnColumnHeaderMouseClick(e)
+        End Sub
+    End Class
+
     Public Class GridControl
         Inherits UserControl
         Implements ISupportInitialize
 
-        Friend ReadOnly Grid As New DataGridView With {.Dock = DockStyle.Fill, .AutoGenerateColumns = False, .ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .AllowUserToOrderColumns = True, .BackgroundColor = Color.White}
+        Friend ReadOnly Grid As New ColumnGrid With {.Dock = DockStyle.Fill, .AutoGenerateColumns = False, .ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .AllowUserToOrderColumns = True, .BackgroundColor = Color.White}
         Friend ReadOnly Footer As New Panel With {.Dock = DockStyle.Bottom, .Height = 22, .Visible = False}
         Private m_dataSource As Object
         Private m_mainView As GridView
@@ -308,6 +347,7 @@ Namespace DevExpress.XtraGrid
             AddHandler Grid.CellFormatting, AddressOf Grid_CellFormatting
             AddHandler Grid.ColumnWidthChanged, Sub(s As Object, e As DataGridViewColumnEventArgs) ColumnChanged(e.Column, False)
             AddHandler Grid.ColumnDisplayIndexChanged, Sub(s As Object, e As DataGridViewColumnEventArgs) ColumnChanged(e.Column, True)
+            AddHandler Grid.ColumnDropped, AddressOf Grid_ColumnDropped
             AddHandler Grid.Scroll, Sub(s As Object, e As ScrollEventArgs) Footer.Invalidate()
             AddHandler Footer.Paint, AddressOf Footer_Paint
         End Sub
@@ -381,7 +421,8 @@ Namespace DevExpress.XtraGrid
             Footer.Invalidate()
         End Sub
 
-        ''' <summary>Puts a column at a position; the others keep their order around it.</summary>
+        ''' <summary>Puts a column at a position; the others keep their order around it. Each column's display
+        ''' place is set anew, since a column added again may keep the place it had before.</summary>
         Friend Sub MoveColumn(ByVal column As GridColumn, ByVal position As Integer)
             Dim order As List(Of DataGridViewColumn) = Grid.Columns.Cast(Of DataGridViewColumn).OrderBy(Function(c) c.DisplayIndex).ToList()
             order.Remove(column.Bound)
@@ -389,6 +430,9 @@ Namespace DevExpress.XtraGrid
             Quietly(Sub()
                         Grid.Columns.Clear()
                         Grid.Columns.AddRange(order.ToArray())
+                        For i As Integer = 0 To order.Count - 1
+                            order(i).DisplayIndex = i
+                        Next
                     End Sub)
         End Sub
 
@@ -406,6 +450,14 @@ Namespace DevExpress.XtraGrid
             Else
                 m_mainView.OnColumnWidthChanged(CType(shown.Tag, GridColumn))
             End If
+        End Sub
+
+        ' A header dropped on another's place moves its column there, and the view is told of the drop once.
+        Private Sub Grid_ColumnDropped(ByVal shown As DataGridViewColumn, ByVal position As Integer)
+            Dim col As GridColumn = TryCast(shown.Tag, GridColumn)
+            If col Is Nothing Then Return
+            MoveColumn(col, position)
+            m_mainView.OnDragObjectDrop(col)
         End Sub
 
         Private Sub Grid_CellFormatting(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs)
