@@ -28,6 +28,7 @@ Public Class XtraUserCtrlGridControl
                 gv.PopulateColumns()
                 ApplyDefaultSkinGridView(gv, gc)
                 ApplyFormat(gv)
+                RestoreGridLayout(gv, m_reportNameselected, g_username, g_companyID)
         End Select
     End Sub
     Public Sub ApplyFormat(ByVal gv As DevExpress.XtraGrid.Views.Grid.GridView)

@@ -97,7 +97,6 @@ Public Class GridTests
             Dim again As New XtraUserCtrlGridControl
             form.XtraTabControlMain.SelectedTabPage.Controls.Add(again)
             again.InitReport(ReportName.InventoryHist, " (SELECT DATEADD(dd, 0, DATEDIFF(dd, 0, sr_movement.txn_datetime ))) <='2026/04/05'")
-            again.RestoreGridLayout(again.gv, "RptInventoryHistory", "tester", 43)
             Assert.Equal(160, again.gv.Columns("Item").Width)
             Assert.Equal({"Actual Qty", "Item"}, again.gv.Columns.OrderBy(Function(c) c.VisibleIndex).Take(2).Select(Function(c) c.FieldName))
         End Using
