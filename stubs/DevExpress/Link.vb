@@ -91,7 +91,11 @@ Namespace DevExpress.XtraPrinting
             Dim page As Page = Nothing
             Dim y As Single = 0
             For i As Integer = 0 To lines.Count - 1
-                If page Is Nothing OrElse y + RowHeight > size.Height - Margins.Bottom - footerHeight Then
+                Dim font As New Font("Tahoma", 8, If(i = 0, FontStyle.Bold, FontStyle.Regular))
+                Dim line As Func(Of GridColumn, String) = lines(i)
+                ' The header row is as tall as its wrapped captions; a data row stays on one line.
+                Dim height As Single = If(i > 0, RowHeight, columns.Select(Function(c) Brick.TextHeight(line(c), font, contentWidth * c.Width / totalWidth - 4, BorderSide.All)).Concat({RowHeight}).Max())
+                If page Is Nothing OrElse y + height > size.Height - Margins.Bottom - footerHeight Then
                     page = New Page With {.Size = size}
                     pages.Add(page)
                     y = Margins.Top + headerHeight
@@ -100,10 +104,10 @@ Namespace DevExpress.XtraPrinting
                 For Each col As GridColumn In columns
                     Dim w As Single = contentWidth * col.Width / totalWidth
                     Dim text As String = lines(i)(col)
-                    page.Bricks.Add(New Brick With {.Rect = New RectangleF(x, y, w, RowHeight), .Text = text, .Borders = BorderSide.All, .Font = New Font("Tahoma", 8, If(i = 0, FontStyle.Bold, FontStyle.Regular)), .Alignment = If(i > 0 AndAlso col.DisplayFormat.FormatType = Utils.FormatType.Numeric, TextAlignment.MiddleRight, TextAlignment.MiddleLeft), .Padding = New PaddingInfo(2, 2, 0, 0, 100)})
+                    page.Bricks.Add(New Brick With {.Rect = New RectangleF(x, y, w, height), .Text = text, .Borders = BorderSide.All, .Font = font, .Alignment = If(i > 0 AndAlso col.DisplayFormat.FormatType = Utils.FormatType.Numeric, TextAlignment.MiddleRight, TextAlignment.MiddleLeft), .Padding = New PaddingInfo(2, 2, 0, 0, 100), .WordWrap = (i = 0)})
                     x += w
                 Next
-                y += RowHeight
+                y += height
             Next
             For n As Integer = 0 To pages.Count - 1
                 DrawArea(header, pages(n), Margins.Top, headerHeight, n + 1, pages.Count)

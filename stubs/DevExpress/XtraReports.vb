@@ -102,26 +102,30 @@ Namespace DevExpress.XtraReports.UI
             Return binding.Evaluate(row)
         End Function
 
+        ''' <summary>The height this control needs for one row in the given width: its own, unless it grows.</summary>
+        Friend Overridable Function NeededHeight(ByVal row As DataRow, ByVal report As XtraReport, ByVal width As Single) As Single
+            Return Size.Height
+        End Function
+
         ''' <summary>Adds this control's bricks at the given origin, in the rectangle given.</summary>
         Friend Overridable Sub Render(ByVal page As Page, ByVal rect As RectangleF, ByVal row As DataRow, ByVal report As XtraReport)
             page.Bricks.Add(New Brick With {.Rect = rect, .Text = TextFor(row), .Font = If(Font, report.Font), .Alignment = TextAlignment, .Borders = Borders, .Padding = Padding})
         End Sub
     End Class
 
-    ''' <summary>A multiline label grows to fit its lines; what lies below it in the band moves down.</summary>
+    ''' <summary>A label or table cell grows to fit its text wrapped in its width; what lies below it in the band moves down.</summary>
     Public Class XRLabel
         Inherits XRControl
 
-        Friend Function NeededHeight(ByVal row As DataRow, ByVal report As XtraReport) As Single
-            If Not Multiline Then Return Size.Height
-            Dim f As Font = If(Font, report.Font)
-            Dim lines As Integer = TextFor(row).TrimEnd().Split(ControlChars.Lf).Length
-            Return Math.Max(Size.Height, lines * f.SizeInPoints * 115 / 72 + Padding.Top + Padding.Bottom)
+        Friend Overrides Function NeededHeight(ByVal row As DataRow, ByVal report As XtraReport, ByVal width As Single) As Single
+            Dim text As String = TextFor(row).TrimEnd()
+            If text = "" Then Return Size.Height
+            Return Math.Max(Size.Height, Brick.TextHeight(text, If(Font, report.Font), width - Padding.Left - Padding.Right, Borders) + Padding.Top + Padding.Bottom)
         End Function
     End Class
 
     Public Class XRTableCell
-        Inherits XRControl
+        Inherits XRLabel
     End Class
 
     Public Class XRTableRow
@@ -129,24 +133,36 @@ Namespace DevExpress.XtraReports.UI
         Public ReadOnly Property Cells As New XRControlCollection
     End Class
 
-    ''' <summary>Rows share the table's height by Weight, cells share the row's width by Weight.</summary>
+    ''' <summary>Rows share the table's height by Weight, cells share the row's width by Weight; a row grows to its tallest cell.</summary>
     Public Class XRTable
         Inherits XRControl
         Implements ISupportInitialize
 
         Public ReadOnly Property Rows As New XRControlCollection
 
+        ''' <summary>Each cell of a row with its width.</summary>
+        Private Function Cells(ByVal tableRow As XRTableRow) As List(Of KeyValuePair(Of XRControl, Single))
+            Dim weights As Double = tableRow.Cells.Sum(Function(c) c.Weight)
+            Return tableRow.Cells.Select(Function(c) New KeyValuePair(Of XRControl, Single)(c, CSng(Size.Width * c.Weight / weights))).ToList()
+        End Function
+
+        Private Function RowHeight(ByVal tableRow As XRTableRow, ByVal row As DataRow, ByVal report As XtraReport) As Single
+            Dim share As Single = CSng(Size.Height * tableRow.Weight / Rows.Sum(Function(r) r.Weight))
+            Return Cells(tableRow).Select(Function(c) c.Key.NeededHeight(row, report, c.Value)).Concat({share}).Max()
+        End Function
+
+        Friend Overrides Function NeededHeight(ByVal row As DataRow, ByVal report As XtraReport, ByVal width As Single) As Single
+            Return Rows.Cast(Of XRTableRow).Sum(Function(r) RowHeight(r, row, report))
+        End Function
+
         Friend Overrides Sub Render(ByVal page As Page, ByVal rect As RectangleF, ByVal row As DataRow, ByVal report As XtraReport)
-            Dim rowWeights As Double = Rows.Sum(Function(r) r.Weight)
             Dim y As Single = rect.Y
             For Each tableRow As XRTableRow In Rows
-                Dim h As Single = CSng(rect.Height * tableRow.Weight / rowWeights)
-                Dim cellWeights As Double = tableRow.Cells.Sum(Function(c) c.Weight)
+                Dim h As Single = RowHeight(tableRow, row, report)
                 Dim x As Single = rect.X
-                For Each cell As XRControl In tableRow.Cells
-                    Dim w As Single = CSng(rect.Width * cell.Weight / cellWeights)
-                    cell.Render(page, New RectangleF(x, y, w, h), row, report)
-                    x += w
+                For Each cell In Cells(tableRow)
+                    cell.Key.Render(page, New RectangleF(x, y, cell.Value, h), row, report)
+                    x += cell.Value
                 Next
                 y += h
             Next
@@ -256,14 +272,14 @@ Namespace DevExpress.XtraReports.UI
             End Get
         End Property
 
-        ''' <summary>Each control's place in the band for this row, and the band's height with grown labels.</summary>
+        ''' <summary>Each control's place in the band for this row, and the band's height with grown controls.</summary>
         Private Function LayOut(ByVal band As Band, ByVal row As DataRow, ByRef height As Single) As List(Of KeyValuePair(Of XRControl, RectangleF))
             Dim places As New List(Of KeyValuePair(Of XRControl, RectangleF))
             Dim grown As New List(Of KeyValuePair(Of Single, Single))
             height = band.Height
             For Each control As XRControl In band.Controls.OrderBy(Function(c) c.Location.Y)
                 Dim shift As Single = grown.Where(Function(g) control.Location.Y >= g.Key).Sum(Function(g) g.Value)
-                Dim h As Single = If(TypeOf control Is XRLabel, CType(control, XRLabel).NeededHeight(row, Me), control.Size.Height)
+                Dim h As Single = control.NeededHeight(row, Me, control.Size.Width)
                 If h > control.Size.Height Then grown.Add(New KeyValuePair(Of Single, Single)(control.Location.Y + control.Size.Height, h - control.Size.Height))
                 places.Add(New KeyValuePair(Of XRControl, RectangleF)(control, New RectangleF(Margins.Left + control.Location.X, control.Location.Y + shift, control.Size.Width, h)))
                 height = Math.Max(height, control.Location.Y + shift + h)
