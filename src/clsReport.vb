@@ -374,17 +374,17 @@ Public Class clsReport
 
             m_strbuilderSQL.Append(" select sr.item_code as 'Item Code',sr.item_desc as 'Item Description',s.serial_no as 'Serial No',")
             m_strbuilderSQL.Append(" case when sum(sr.in_qty) > 0 then (select top 1 txn_datetime from sr_movement")
-            m_strbuilderSQL.Append(" where serial_no = s.serial_no and (txn_type = 'IN') order by txn_no asc) end as 'IN Date',")
-            m_strbuilderSQL.Append(" case when sum(sr.out_qty) > 0 then (select top 1 txn_datetime from sr_movement where serial_no = s.serial_no and (txn_type = 'OUT') order by txn_no desc) end as 'OUT Date',")
+            m_strbuilderSQL.Append(" where serial_no = s.serial_no and company_id = @companyid and (txn_type = 'IN') order by txn_no asc) end as 'IN Date',")
+            m_strbuilderSQL.Append(" case when sum(sr.out_qty) > 0 then (select top 1 txn_datetime from sr_movement where serial_no = s.serial_no and company_id = @companyid and (txn_type = 'OUT') order by txn_no desc) end as 'OUT Date',")
             m_strbuilderSQL.Append(" sum(sr.in_qty) as 'IN Qty',sum(sr.out_qty) as 'OUT Qty',")
             m_strbuilderSQL.Append(" (select datediff(day,(select top 1 txn_datetime from sr_movement where serial_no = s.serial_no")
-            m_strbuilderSQL.Append(" and (txn_type = 'IN')")
-            m_strbuilderSQL.Append(" order by txn_no asc),isnull((select top 1 txn_datetime from sr_movement where serial_no = s.serial_no and (txn_type = 'OUT') order by txn_no desc),getdate()))) as 'Day(s) in Store',")
+            m_strbuilderSQL.Append(" and company_id = @companyid and (txn_type = 'IN')")
+            m_strbuilderSQL.Append(" order by txn_no asc),isnull((select top 1 txn_datetime from sr_movement where serial_no = s.serial_no and company_id = @companyid and (txn_type = 'OUT') order by txn_no desc),getdate()))) as 'Day(s) in Store',")
             m_strbuilderSQL.Append(" sr.stk_bal as 'Inventory Balance',sr.reserve_col1,sr.reserve_col2, sr.batch_no as 'Batch No',sr.lot_no as 'Lot No',sr.our_invoice_no 'Our Invoice No'")
             m_strbuilderSQL.Append(" from sr_movement sr")
             m_strbuilderSQL.Append(" left join stock s")
-            m_strbuilderSQL.Append(" on sr.serial_no = s.serial_no")
-            m_strbuilderSQL.Append(" where (sr.txn_type = 'IN' or sr.txn_type = 'OUT') ")
+            m_strbuilderSQL.Append(" on sr.serial_no = s.serial_no and s.company_id = sr.company_id")
+            m_strbuilderSQL.Append(" where sr.company_id = @companyid and (sr.txn_type = 'IN' or sr.txn_type = 'OUT') ")
 
             If strwhereclause <> String.Empty Then
                 m_strbuilderSQL.Append(" and")
@@ -399,6 +399,7 @@ Public Class clsReport
             m_sqlAdapter.SelectCommand.CommandType = Data.CommandType.Text
             m_sqlAdapter.SelectCommand.CommandText = m_strbuilderSQL.ToString()
             m_sqlAdapter.SelectCommand.CommandTimeout = g_ConstCommandTimeOut
+            m_sqlAdapter.SelectCommand.Parameters.Add("@companyid", SqlDbType.Int).Value = companyid
 
 
             m_sqlAdapter.Fill(m_dstemp, "item_days_in_store")
@@ -431,10 +432,10 @@ Public Class clsReport
             m_strbuilderSQL.Append(" st.lct_code as 'Location'")
             m_strbuilderSQL.Append(" FROM stock s")
             m_strbuilderSQL.Append(" INNER JOIN storage st")
-            m_strbuilderSQL.Append(" ON s. serial_no = st .serial_no")
+            m_strbuilderSQL.Append(" ON s. serial_no = st .serial_no AND st.company_id = s.company_id")
             m_strbuilderSQL.Append(" JOIN item_uom_matrix x")
-            m_strbuilderSQL.Append(" ON s. item_code = (SELECT TOP 1 item_code FROM item_master WHERE id = x.item_id)")
-            m_strbuilderSQL.Append(" WHERE x.uom_x <> x.uom_y AND s.uom <> x.uom_x")
+            m_strbuilderSQL.Append(" ON s. item_code = (SELECT TOP 1 item_code FROM item_master WHERE id = x.item_id AND company_id = s.company_id)")
+            m_strbuilderSQL.Append(" WHERE s.company_id = @companyid AND x.uom_x <> x.uom_y AND s.uom <> x.uom_x")
             If strwhere <> String.Empty Then
                 m_strbuilderSQL.Append(strwhere)
             End If
@@ -446,6 +447,7 @@ Public Class clsReport
             m_sqlAdapter.SelectCommand.CommandType = Data.CommandType.Text
             m_sqlAdapter.SelectCommand.CommandText = m_strbuilderSQL.ToString()
             m_sqlAdapter.SelectCommand.CommandTimeout = g_ConstCommandTimeOut
+            m_sqlAdapter.SelectCommand.Parameters.Add("@companyid", SqlDbType.Int).Value = companyid
 
 
             m_sqlAdapter.Fill(m_dstemp, "current_inventory_list")

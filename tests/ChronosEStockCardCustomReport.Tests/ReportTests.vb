@@ -88,6 +88,10 @@ Public Class ReportTests
         Database.Run("insert into image_file (id, image_data) values (@p0, @p1)", 34L, New ImageConverter().ConvertTo(New Bitmap(5, 5), GetType(Byte())))
         Database.Run("insert into company_profile (id, company_name, logo) values (@p0, @p1, @p2)", 34, "Days Company", 34L)
         Database.Run("insert into customer (company_id, cust_code, cust_name, address1, city, status_id) values (@p0, @p1, @p2, @p3, @p4, @p5)", 34, "ID1", "Days Customer", "1 Jalan Satu", "Klang", 1)
+        ' Another company's movements and stock under the same serial and customer stay out.
+        Movement(134, New Date(2026, 4, 20, 8, 0, 0), "IN", "001", "ID-1", 7, 0, "IDS-1", "Days Customer")
+        Movement(134, New Date(2026, 5, 5, 8, 0, 0), "OUT", "003", "ID-1", 0, 7, "IDS-1", "Days Customer")
+        Database.Run("insert into stock (company_id, serial_no, item_code, qty) values (@p0, @p1, @p2, @p3)", 134, "IDS-1", "ID-1", 0)
         Movement(34, New Date(2026, 5, 1, 8, 0, 0), "IN", "001", "ID-1", 10, 0, "IDS-1", "Days Customer")
         Movement(34, New Date(2026, 5, 11, 8, 0, 0), "OUT", "003", "ID-1", 0, 10, "IDS-1", "Days Customer")
         Database.Run("insert into stock (company_id, serial_no, item_code, qty) values (@p0, @p1, @p2, @p3)", 34, "IDS-1", "ID-1", 0)
@@ -120,6 +124,11 @@ Public Class ReportTests
             Database.Run("insert into stock (company_id, serial_no, item_code, item_desc, lot_no, cust_name, uom, qty) values (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7)", 35, s.Sn, s.Item, s.Item, "LOT-" & s.Sn, s.Cust, "CTN", s.Qty)
             Database.Run("insert into storage (company_id, serial_no, lct_code) values (@p0, @p1, @p2)", 35, s.Sn, "R35")
         Next
+        ' Another company's item, uom ratio, stock and storage under the same code, serial and customer stay out.
+        Database.Run("insert into item_master (company_id, item_code, status_id) values (@p0, @p1, @p2)", 135, "CA-35", 1)
+        Database.Run("insert into item_uom_matrix (item_id, uom_x, uom_y, ratio) values (@p0, @p1, @p2, @p3)", Database.Run("select id from item_master where item_code = @p0 and company_id = @p1", "CA-35", 135), "CBM", "CTN", 0.75)
+        Database.Run("insert into stock (company_id, serial_no, item_code, item_desc, lot_no, cust_name, uom, qty) values (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7)", 135, "S35-1", "CA-35", "CA-35", "LOT-S35-1", "Inv One", "CTN", 5)
+        Database.Run("insert into storage (company_id, serial_no, lct_code) values (@p0, @p1, @p2)", 135, "S35-1", "R135")
         Using form As XtraFrmMain = Ui.Open(35)
             Ui.Pick(form, "Current Inventory List")
             form.cboCust.EditValue = "IO1"
