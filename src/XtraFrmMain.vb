@@ -323,7 +323,11 @@ Public Class XtraFrmMain
 
                     If cboCust.Properties.DataSource IsNot Nothing Then
                         Dim displayvalue As String = cboCust.Properties.GetDisplayTextByKeyValue(cboCust.EditValue.ToString).ToString
-                        If displayvalue <> String.Empty Then
+                        If displayvalue = "<ALL>" Then
+                            sbFilter.Remove(0, sbFilter.Length)
+                        ElseIf displayvalue = "<BLANK>" Then
+                            sbFilter.Append(" (sr.cust_name is null or sr.cust_name = '')")
+                        ElseIf displayvalue <> String.Empty Then
                             sbFilter.Append(" sr.cust_name = '" & FixString(displayvalue) & "'")
                         Else
                             XtraMessageBox.Show(My.Resources.MSG_NO_CUSTOMER, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -334,7 +338,7 @@ Public Class XtraFrmMain
 
                     ' To add date range into sql string
                     If datefrom.Text.Trim <> String.Empty Or dateto.Text.Trim <> String.Empty Then
-                        sbFilter.Append(" and")
+                        If sbFilter.Length > 0 Then sbFilter.Append(" and")
                         sbFilter.Append(" (sr.txn_datetime >= '" & FixString(datefrom.Text.Trim) & "' and sr.txn_datetime <= DATEADD(d,1,'" & FixString(dateto.Text.Trim) & "'))")
                     End If
                     ' To initialization tab

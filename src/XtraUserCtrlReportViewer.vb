@@ -59,8 +59,8 @@ Public Class XtraUserCtrlReportViewer
         ' Used only for the department label on the daily stock report.
         m_strUserDepartment = strUserDepartment
 
-        ' Used by the days-in-store and inventory headers. The inventory report treats "<ALL>" and
-        ' "<BLANK>" as labels, not as codes.
+        ' Used by the days-in-store and inventory headers, which both print "<ALL>" and "<BLANK>"
+        ' as they are.
         m_strCustomerCode = strcustomercode
     End Sub
 #End Region
@@ -371,8 +371,9 @@ Public Class XtraUserCtrlReportViewer
                 'get customer info
                 Dim dsCustomer As New DataSet
                 ' The row check reads Tables(0) but the fields are read from customer_profile, so
-                ' the result's first table must have that name. With no row, lblCustomer stays as
-                ' designed.
+                ' the result's first table must have that name. With no row, as for "<ALL>" and
+                ' "<BLANK>", lblCustomer shows the code as it is.
+                objXtraReportItemDaysInStore.lblCustomer.Text = m_strCustomerCode
                 dsCustomer = m_clsReport.LookupCustomerByCode(General.g_companyID, m_strCustomerCode)
 
                 If Not dsCustomer Is Nothing AndAlso dsCustomer.Tables.Count > 0 AndAlso dsCustomer.Tables(0).Rows.Count > 0 Then

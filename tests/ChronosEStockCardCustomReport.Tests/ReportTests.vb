@@ -94,6 +94,7 @@ Public Class ReportTests
         Database.Run("insert into stock (company_id, serial_no, item_code, qty) values (@p0, @p1, @p2, @p3)", 134, "IDS-1", "ID-1", 0)
         Movement(34, New Date(2026, 5, 1, 8, 0, 0), "IN", "001", "ID-1", 10, 0, "IDS-1", "Days Customer")
         Movement(34, New Date(2026, 5, 11, 8, 0, 0), "OUT", "003", "ID-1", 0, 10, "IDS-1", "Days Customer")
+        Movement(34, New Date(2026, 5, 3, 8, 0, 0), "IN", "001", "ID-2", 4, 0, "IDS-2", "")
         Database.Run("insert into stock (company_id, serial_no, item_code, qty) values (@p0, @p1, @p2, @p3)", 34, "IDS-1", "ID-1", 0)
         Using form As XtraFrmMain = Ui.Open(34)
             Ui.Pick(form, "Item Days In Store")
@@ -110,6 +111,18 @@ Public Class ReportTests
             Assert.Equal(2, texts.Where(Function(t) t = "ID-1").Count())
             Assert.Equal("10", Ui.LineAfter(viewer, "ID-1")(6))
             Assert.Equal("Test Person", Ui.LineAfter(viewer, "Prepared By:")(0))
+            ' <ALL> takes every customer's movements, <BLANK> those without a customer.
+            form.cboCust.EditValue = "<ALL>"
+            Assert.Null(Ui.Find(form))
+            Dim all As List(Of String) = Ui.Texts(Ui.Viewer(form))
+            Assert.Equal(2, all.Where(Function(t) t = "ID-1").Count())
+            Assert.Contains("ID-2", all)
+            Assert.Contains("<ALL>", all)
+            form.cboCust.EditValue = "<BLANK>"
+            Assert.Null(Ui.Find(form))
+            Dim blank As List(Of String) = Ui.Texts(Ui.Viewer(form))
+            Assert.Contains("ID-2", blank)
+            Assert.DoesNotContain("ID-1", blank)
         End Using
     End Sub
 
