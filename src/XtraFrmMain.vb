@@ -332,6 +332,7 @@ Public Class XtraFrmMain
                         Else
                             XtraMessageBox.Show(My.Resources.MSG_NO_CUSTOMER, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             cboCust.Focus()
+                            GEN_SQL = -1
                             Exit Function
                         End If
                     End If
