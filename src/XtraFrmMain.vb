@@ -543,11 +543,11 @@ Public Class XtraFrmMain
     End Sub
 
     Private Sub gLKGroup_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles gLKGroup.Enter
-        GetItemGroup()
+        If gLKGroup.Properties.DataSource Is Nothing Then GetItemGroup()
     End Sub
 
     Private Sub GridLooKupDepartment_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridLooKupDepartment.Enter
-        GetUserDepartment()
+        If GridLooKupDepartment.Properties.DataSource Is Nothing Then GetUserDepartment()
     End Sub
 
     Private Sub tvReport_NodeMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs) Handles tvReport.NodeMouseClick
