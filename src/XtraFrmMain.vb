@@ -260,6 +260,9 @@ Public Class XtraFrmMain
                         DailyStock.Dock = DockStyle.Fill
                     Else
                         XtraTabControlMain.SelectedTabPage = tabDailyStock
+                        For Each oldReport As Control In tabDailyStock.Controls.Cast(Of Control).ToList
+                            oldReport.Dispose()
+                        Next
                         tabDailyStock.Controls.Clear()
                         Dim DailyStockNewTab = New XtraUserCtrlReportViewer("", m_strDailyStockFilterString, m_strStockSummaryFilterString, CDate(Format(CDate(updStartDate.Text.Trim), g_dateConst)), gLKGroup.Text.Trim, gLKGroup.EditValue.ToString.Trim, department)
                         tabDailyStock.Controls.Add(DailyStockNewTab)
@@ -305,6 +308,9 @@ Public Class XtraFrmMain
                         historyData.InitReport(strReportName, sbFilter.ToString)
                     Else
                         XtraTabControlMain.SelectedTabPage = tabHistory
+                        For Each oldReport As Control In tabHistory.Controls.Cast(Of Control).ToList
+                            oldReport.Dispose()
+                        Next
                         tabHistory.Controls.Clear()
                         Dim newHistoryData As New XtraUserCtrlGridControl
                         tabHistory.Controls.Add(newHistoryData)
@@ -367,6 +373,9 @@ Public Class XtraFrmMain
                         DailyStock.Dock = DockStyle.Fill
                     Else
                         XtraTabControlMain.SelectedTabPage = tabItemDaysinStore
+                        For Each oldReport As Control In tabItemDaysinStore.Controls.Cast(Of Control).ToList
+                            oldReport.Dispose()
+                        Next
                         tabItemDaysinStore.Controls.Clear()
                         Dim DailyStockNewTab = New XtraUserCtrlReportViewer(cboCust.EditValue.ToString, sbFilter.ToString, "", Nothing, "", "", "")
                         tabItemDaysinStore.Controls.Add(DailyStockNewTab)
@@ -424,6 +433,9 @@ Public Class XtraFrmMain
                         CurrentInventory.Dock = DockStyle.Fill
                     Else
                         XtraTabControlMain.SelectedTabPage = tabCurrentInventory
+                        For Each oldReport As Control In tabCurrentInventory.Controls.Cast(Of Control).ToList
+                            oldReport.Dispose()
+                        Next
                         tabCurrentInventory.Controls.Clear()
                         Dim DailyStockNewTab = New XtraUserCtrlReportViewer(cboCust.EditValue.ToString, sbFilter.ToString, "", Nothing, "", "", "")
                         tabCurrentInventory.Controls.Add(DailyStockNewTab)
@@ -578,7 +590,9 @@ Public Class XtraFrmMain
         If XtraTabControlMain.SelectedTabPage Is Nothing Then
             Exit Sub
         End If
-        XtraTabControlMain.TabPages.Remove(XtraTabControlMain.SelectedTabPage)
+        Dim closedTab As XtraTabPage = XtraTabControlMain.SelectedTabPage
+        XtraTabControlMain.TabPages.Remove(closedTab)
+        closedTab.Dispose()
     End Sub
 
 End Class

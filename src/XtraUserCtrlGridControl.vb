@@ -348,6 +348,8 @@ Public Class XtraUserCtrlGridControl
         ' The preview dialog is modal, so the settings saved here include changes made in the
         ' preview.
         SavePreviewSetting(link, m_strReportType)
+        link.Dispose()
+        printSystem.Dispose()
 
     End Sub
     Private Sub PrintableComponentLink1_CreateReportHeaderArea(ByVal sender As Object, ByVal e As CreateAreaEventArgs)
