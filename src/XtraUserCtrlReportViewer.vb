@@ -263,9 +263,10 @@ Public Class XtraUserCtrlReportViewer
 
                     ' An empty or blank department leaves the label as designed. A name without
                     ' the word "department" gets it appended, so "Stores" prints as "STORES
-                    ' DEPARTMENT". A name that already has the word is only upper-cased.
+                    ' DEPARTMENT". A name that already has the word, in any letter case, is only
+                    ' upper-cased.
                     If m_strUserDepartment.ToString.Trim <> String.Empty Then
-                        If InStr(m_strUserDepartment, "department") = 0 Then
+                        If InStr(m_strUserDepartment, "department", CompareMethod.Text) = 0 Then
                             DailystockRpt.XrLabelDepartment.Text = (m_strUserDepartment & " department").ToUpper
                         Else
                             DailystockRpt.XrLabelDepartment.Text = m_strUserDepartment.ToUpper
