@@ -129,7 +129,7 @@ Public Class XtraUserCtrlReportViewer
                     DailystockRpt.DataMember = dsDailystock.Tables("daily_stock").TableName
 
 
-                    Dim clsDays As Integer
+                    Dim i As Integer
 
                     Dim intPDQty As Double = 0
                     Dim intPDMT As Double = 0
@@ -149,109 +149,109 @@ Public Class XtraUserCtrlReportViewer
                     ' own labels. Any other code is a correction, and it is added both to its
                     ' correction total and to the subtotal of its side, so the subtotals already
                     ' contain the corrections.
-                    For clsDays = 0 To dsSumryLvl.Tables(0).Rows.Count - 1
-                        If dsSumryLvl.Tables(0).Rows(clsDays).Item("txn_type").ToString.ToUpper = "IN" Or dsSumryLvl.Tables(0).Rows(clsDays).Item("txn_type").ToString.ToUpper = "ADJI" Then
-                            Select Case dsSumryLvl.Tables(0).Rows(clsDays).Item("txn_task_code").ToString
+                    For i = 0 To dsSumryLvl.Tables(0).Rows.Count - 1
+                        If dsSumryLvl.Tables(0).Rows(i).Item("txn_type").ToString.ToUpper = "IN" Or dsSumryLvl.Tables(0).Rows(i).Item("txn_type").ToString.ToUpper = "ADJI" Then
+                            Select Case dsSumryLvl.Tables(0).Rows(i).Item("txn_task_code").ToString
                                 Case "001"
                                     ' When two rows share a code, the label shows the last row
                                     ' read while the subtotal adds both rows.
-                                    DailystockRpt.XrLblPDQty.Text = dsSumryLvl.Tables(0).Rows(clsDays).Item("PCS").ToString
-                                    DailystockRpt.XrLblPDMT.Text = Format(CDbl(dsSumryLvl.Tables(0).Rows(clsDays).Item("MT").ToString), "0.00")
+                                    DailystockRpt.XrLblPDQty.Text = dsSumryLvl.Tables(0).Rows(i).Item("PCS").ToString
+                                    DailystockRpt.XrLblPDMT.Text = Format(CDbl(dsSumryLvl.Tables(0).Rows(i).Item("MT").ToString), "0.00")
 
                                     ' A null PCS or MT reads as an empty string and is left out of
                                     ' the sums, the same as adding zero.
-                                    If dsSumryLvl.Tables(0).Rows(clsDays).Item("PCS").ToString <> String.Empty Then
-                                        intPDQty += CDbl(dsSumryLvl.Tables(0).Rows(clsDays).Item("PCS"))
+                                    If dsSumryLvl.Tables(0).Rows(i).Item("PCS").ToString <> String.Empty Then
+                                        intPDQty += CDbl(dsSumryLvl.Tables(0).Rows(i).Item("PCS"))
                                     End If
 
-                                    If dsSumryLvl.Tables(0).Rows(clsDays).Item("MT").ToString <> String.Empty Then
-                                        intPDMT += CDbl(dsSumryLvl.Tables(0).Rows(clsDays).Item("MT"))
+                                    If dsSumryLvl.Tables(0).Rows(i).Item("MT").ToString <> String.Empty Then
+                                        intPDMT += CDbl(dsSumryLvl.Tables(0).Rows(i).Item("MT"))
                                     End If
 
                                 Case "002"
-                                    DailystockRpt.XrLblRtnInQty.Text = dsSumryLvl.Tables(0).Rows(clsDays).Item("PCS").ToString
-                                    DailystockRpt.XrLblRtnInMT.Text = Format(CDbl(dsSumryLvl.Tables(0).Rows(clsDays).Item("MT").ToString), "0.00")
+                                    DailystockRpt.XrLblRtnInQty.Text = dsSumryLvl.Tables(0).Rows(i).Item("PCS").ToString
+                                    DailystockRpt.XrLblRtnInMT.Text = Format(CDbl(dsSumryLvl.Tables(0).Rows(i).Item("MT").ToString), "0.00")
 
-                                    If dsSumryLvl.Tables(0).Rows(clsDays).Item("PCS").ToString <> String.Empty Then
-                                        intPDQty += CDbl(dsSumryLvl.Tables(0).Rows(clsDays).Item("PCS"))
+                                    If dsSumryLvl.Tables(0).Rows(i).Item("PCS").ToString <> String.Empty Then
+                                        intPDQty += CDbl(dsSumryLvl.Tables(0).Rows(i).Item("PCS"))
                                     End If
 
-                                    If dsSumryLvl.Tables(0).Rows(clsDays).Item("MT").ToString <> String.Empty Then
-                                        intPDMT += CDbl(dsSumryLvl.Tables(0).Rows(clsDays).Item("MT"))
+                                    If dsSumryLvl.Tables(0).Rows(i).Item("MT").ToString <> String.Empty Then
+                                        intPDMT += CDbl(dsSumryLvl.Tables(0).Rows(i).Item("MT"))
                                     End If
                                 Case Else
 
-                                    If dsSumryLvl.Tables(0).Rows(clsDays).Item("PCS").ToString <> String.Empty Then
-                                        intCorrectionInQty += CDbl(dsSumryLvl.Tables(0).Rows(clsDays).Item("PCS"))
+                                    If dsSumryLvl.Tables(0).Rows(i).Item("PCS").ToString <> String.Empty Then
+                                        intCorrectionInQty += CDbl(dsSumryLvl.Tables(0).Rows(i).Item("PCS"))
                                     End If
 
-                                    If dsSumryLvl.Tables(0).Rows(clsDays).Item("MT").ToString <> String.Empty Then
-                                        intCorrectionInMT += CDbl(dsSumryLvl.Tables(0).Rows(clsDays).Item("MT"))
+                                    If dsSumryLvl.Tables(0).Rows(i).Item("MT").ToString <> String.Empty Then
+                                        intCorrectionInMT += CDbl(dsSumryLvl.Tables(0).Rows(i).Item("MT"))
                                     End If
 
-                                    If dsSumryLvl.Tables(0).Rows(clsDays).Item("PCS").ToString <> String.Empty Then
-                                        intPDQty += CDbl(dsSumryLvl.Tables(0).Rows(clsDays).Item("PCS"))
+                                    If dsSumryLvl.Tables(0).Rows(i).Item("PCS").ToString <> String.Empty Then
+                                        intPDQty += CDbl(dsSumryLvl.Tables(0).Rows(i).Item("PCS"))
                                     End If
 
 
-                                    If dsSumryLvl.Tables(0).Rows(clsDays).Item("MT").ToString <> String.Empty Then
-                                        intPDMT += CDbl(dsSumryLvl.Tables(0).Rows(clsDays).Item("MT"))
+                                    If dsSumryLvl.Tables(0).Rows(i).Item("MT").ToString <> String.Empty Then
+                                        intPDMT += CDbl(dsSumryLvl.Tables(0).Rows(i).Item("MT"))
                                     End If
 
                             End Select
                         Else
-                            Select Case dsSumryLvl.Tables(0).Rows(clsDays).Item("txn_task_code").ToString
+                            Select Case dsSumryLvl.Tables(0).Rows(i).Item("txn_task_code").ToString
                                 Case "003"
-                                    DailystockRpt.XrLblDespQty.Text = dsSumryLvl.Tables(0).Rows(clsDays).Item("PCS").ToString
-                                    DailystockRpt.XrLblDespMT.Text = Format(CDbl(dsSumryLvl.Tables(0).Rows(clsDays).Item("MT").ToString), "0.00")
+                                    DailystockRpt.XrLblDespQty.Text = dsSumryLvl.Tables(0).Rows(i).Item("PCS").ToString
+                                    DailystockRpt.XrLblDespMT.Text = Format(CDbl(dsSumryLvl.Tables(0).Rows(i).Item("MT").ToString), "0.00")
 
-                                    If dsSumryLvl.Tables(0).Rows(clsDays).Item("PCS").ToString <> String.Empty Then
-                                        intDespQty += CDbl(dsSumryLvl.Tables(0).Rows(clsDays).Item("PCS"))
+                                    If dsSumryLvl.Tables(0).Rows(i).Item("PCS").ToString <> String.Empty Then
+                                        intDespQty += CDbl(dsSumryLvl.Tables(0).Rows(i).Item("PCS"))
                                     End If
 
-                                    If dsSumryLvl.Tables(0).Rows(clsDays).Item("MT").ToString <> String.Empty Then
-                                        intDespMT += CDbl(dsSumryLvl.Tables(0).Rows(clsDays).Item("MT"))
+                                    If dsSumryLvl.Tables(0).Rows(i).Item("MT").ToString <> String.Empty Then
+                                        intDespMT += CDbl(dsSumryLvl.Tables(0).Rows(i).Item("MT"))
                                     End If
                                 Case "004"
-                                    DailystockRpt.XrLblRtnOutQty.Text = dsSumryLvl.Tables(0).Rows(clsDays).Item("PCS").ToString
-                                    DailystockRpt.XrLblRtnOutMT.Text = Format(CDbl(dsSumryLvl.Tables(0).Rows(clsDays).Item("MT").ToString), "0.00")
+                                    DailystockRpt.XrLblRtnOutQty.Text = dsSumryLvl.Tables(0).Rows(i).Item("PCS").ToString
+                                    DailystockRpt.XrLblRtnOutMT.Text = Format(CDbl(dsSumryLvl.Tables(0).Rows(i).Item("MT").ToString), "0.00")
 
-                                    If dsSumryLvl.Tables(0).Rows(clsDays).Item("PCS").ToString <> String.Empty Then
-                                        intDespQty += CDbl(dsSumryLvl.Tables(0).Rows(clsDays).Item("PCS"))
+                                    If dsSumryLvl.Tables(0).Rows(i).Item("PCS").ToString <> String.Empty Then
+                                        intDespQty += CDbl(dsSumryLvl.Tables(0).Rows(i).Item("PCS"))
                                     End If
 
-                                    If dsSumryLvl.Tables(0).Rows(clsDays).Item("MT").ToString <> String.Empty Then
-                                        intDespMT += CDbl(dsSumryLvl.Tables(0).Rows(clsDays).Item("MT"))
+                                    If dsSumryLvl.Tables(0).Rows(i).Item("MT").ToString <> String.Empty Then
+                                        intDespMT += CDbl(dsSumryLvl.Tables(0).Rows(i).Item("MT"))
                                     End If
 
                                 Case "005"
-                                    DailystockRpt.XrLblSampleQty.Text = dsSumryLvl.Tables(0).Rows(clsDays).Item("PCS").ToString
-                                    DailystockRpt.XrLblSampleMT.Text = Format(CDbl(dsSumryLvl.Tables(0).Rows(clsDays).Item("MT").ToString), "0.00")
+                                    DailystockRpt.XrLblSampleQty.Text = dsSumryLvl.Tables(0).Rows(i).Item("PCS").ToString
+                                    DailystockRpt.XrLblSampleMT.Text = Format(CDbl(dsSumryLvl.Tables(0).Rows(i).Item("MT").ToString), "0.00")
 
-                                    If dsSumryLvl.Tables(0).Rows(clsDays).Item("PCS").ToString <> String.Empty Then
-                                        intDespQty += CDbl(dsSumryLvl.Tables(0).Rows(clsDays).Item("PCS"))
+                                    If dsSumryLvl.Tables(0).Rows(i).Item("PCS").ToString <> String.Empty Then
+                                        intDespQty += CDbl(dsSumryLvl.Tables(0).Rows(i).Item("PCS"))
                                     End If
 
-                                    If dsSumryLvl.Tables(0).Rows(clsDays).Item("MT").ToString <> String.Empty Then
-                                        intDespMT += CDbl(dsSumryLvl.Tables(0).Rows(clsDays).Item("MT"))
+                                    If dsSumryLvl.Tables(0).Rows(i).Item("MT").ToString <> String.Empty Then
+                                        intDespMT += CDbl(dsSumryLvl.Tables(0).Rows(i).Item("MT"))
                                     End If
 
                                 Case Else
-                                    If dsSumryLvl.Tables(0).Rows(clsDays).Item("PCS").ToString <> String.Empty Then
-                                        intCorrectionOutQty += CDbl(dsSumryLvl.Tables(0).Rows(clsDays).Item("PCS"))
+                                    If dsSumryLvl.Tables(0).Rows(i).Item("PCS").ToString <> String.Empty Then
+                                        intCorrectionOutQty += CDbl(dsSumryLvl.Tables(0).Rows(i).Item("PCS"))
                                     End If
 
-                                    If dsSumryLvl.Tables(0).Rows(clsDays).Item("MT").ToString <> String.Empty Then
-                                        intCorrectionOutMT += CDbl(dsSumryLvl.Tables(0).Rows(clsDays).Item("MT"))
+                                    If dsSumryLvl.Tables(0).Rows(i).Item("MT").ToString <> String.Empty Then
+                                        intCorrectionOutMT += CDbl(dsSumryLvl.Tables(0).Rows(i).Item("MT"))
                                     End If
 
 
-                                    If dsSumryLvl.Tables(0).Rows(clsDays).Item("PCS").ToString <> String.Empty Then
-                                        intDespQty += CDbl(dsSumryLvl.Tables(0).Rows(clsDays).Item("PCS"))
+                                    If dsSumryLvl.Tables(0).Rows(i).Item("PCS").ToString <> String.Empty Then
+                                        intDespQty += CDbl(dsSumryLvl.Tables(0).Rows(i).Item("PCS"))
                                     End If
 
-                                    If dsSumryLvl.Tables(0).Rows(clsDays).Item("MT").ToString <> String.Empty Then
-                                        intDespMT += CDbl(dsSumryLvl.Tables(0).Rows(clsDays).Item("MT"))
+                                    If dsSumryLvl.Tables(0).Rows(i).Item("MT").ToString <> String.Empty Then
+                                        intDespMT += CDbl(dsSumryLvl.Tables(0).Rows(i).Item("MT"))
                                     End If
 
 
@@ -472,7 +472,6 @@ Public Class XtraUserCtrlReportViewer
                 objXtraReportCurrentInventoryList.lblTotal.Text = SelectDistinct(dsCurrentInven.Tables(0).TableName, dsCurrentInven.Tables(0), "Product Code").Rows.Count
                 Dim intTotalQty As Double = 0
                 Dim intTotalCBM As Double = 0
-                Dim intCbm As Integer = 0
 
                 For Each dr As DataRow In dsCurrentInven.Tables(0).Rows
                     ' Each Qty and CBM goes through its string form and back to Double by implicit
