@@ -359,33 +359,33 @@ Public Class XtraFrmMain
                         End If
                     Next
                     If Not blnFlagExist Then
-                        Dim DailyStock = New XtraUserCtrlReportViewer(cboCust.EditValue.ToString, sbFilter.ToString, "", Nothing, "", "", "")
-                        tabItemDaysinStore.Controls.Add(DailyStock)
+                        Dim ItemDaysInStore = New XtraUserCtrlReportViewer(cboCust.EditValue.ToString, sbFilter.ToString, "", Nothing, "", "", "")
+                        tabItemDaysinStore.Controls.Add(ItemDaysInStore)
                         XtraTabControlMain.TabPages.Add(tabItemDaysinStore)
                         XtraTabControlMain.SelectedTabPageIndex = XtraTabControlMain.TabPages.IndexOf(tabItemDaysinStore)
-                        If Not DailyStock.g_IsRecordExist Then
-                            DailyStock.Dispose()
+                        If Not ItemDaysInStore.g_IsRecordExist Then
+                            ItemDaysInStore.Dispose()
                             tabItemDaysinStore.Dispose()
                             GEN_SQL = 0
                             Exit Function
                         End If
                         tabItemDaysinStore.Text = g_strSelectedReportTitle
-                        DailyStock.Dock = DockStyle.Fill
+                        ItemDaysInStore.Dock = DockStyle.Fill
                     Else
                         XtraTabControlMain.SelectedTabPage = tabItemDaysinStore
                         For Each oldReport As Control In tabItemDaysinStore.Controls.Cast(Of Control).ToList
                             oldReport.Dispose()
                         Next
                         tabItemDaysinStore.Controls.Clear()
-                        Dim DailyStockNewTab = New XtraUserCtrlReportViewer(cboCust.EditValue.ToString, sbFilter.ToString, "", Nothing, "", "", "")
-                        tabItemDaysinStore.Controls.Add(DailyStockNewTab)
-                        If Not DailyStockNewTab.g_IsRecordExist Then
-                            DailyStockNewTab.Dispose()
+                        Dim ItemDaysInStoreNewTab = New XtraUserCtrlReportViewer(cboCust.EditValue.ToString, sbFilter.ToString, "", Nothing, "", "", "")
+                        tabItemDaysinStore.Controls.Add(ItemDaysInStoreNewTab)
+                        If Not ItemDaysInStoreNewTab.g_IsRecordExist Then
+                            ItemDaysInStoreNewTab.Dispose()
                             tabItemDaysinStore.Dispose()
                             GEN_SQL = 0
                             Exit Function
                         End If
-                        DailyStockNewTab.Dock = DockStyle.Fill
+                        ItemDaysInStoreNewTab.Dock = DockStyle.Fill
                     End If
                     sbFilter = Nothing
                     Return 1
@@ -437,15 +437,15 @@ Public Class XtraFrmMain
                             oldReport.Dispose()
                         Next
                         tabCurrentInventory.Controls.Clear()
-                        Dim DailyStockNewTab = New XtraUserCtrlReportViewer(cboCust.EditValue.ToString, sbFilter.ToString, "", Nothing, "", "", "")
-                        tabCurrentInventory.Controls.Add(DailyStockNewTab)
-                        If Not DailyStockNewTab.g_IsRecordExist Then
-                            DailyStockNewTab.Dispose()
+                        Dim CurrentInventoryNewTab = New XtraUserCtrlReportViewer(cboCust.EditValue.ToString, sbFilter.ToString, "", Nothing, "", "", "")
+                        tabCurrentInventory.Controls.Add(CurrentInventoryNewTab)
+                        If Not CurrentInventoryNewTab.g_IsRecordExist Then
+                            CurrentInventoryNewTab.Dispose()
                             tabCurrentInventory.Dispose()
                             GEN_SQL = 0
                             Exit Function
                         End If
-                        DailyStockNewTab.Dock = DockStyle.Fill
+                        CurrentInventoryNewTab.Dock = DockStyle.Fill
                     End If
                     sbFilter = Nothing
                     Return 1
