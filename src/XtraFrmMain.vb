@@ -94,7 +94,6 @@ Public Class XtraFrmMain
     End Sub
 
     Private Function ConvertReportTitleToReportName(ByVal strReportTitle As String) As ReportName
-        ConvertReportTitleToReportName = New ReportName
         Select Case strReportTitle
             Case "Daily Stock"
                 ConvertReportTitleToReportName = ReportName.DailyStockReport
@@ -145,7 +144,6 @@ Public Class XtraFrmMain
         gLKGroup.Properties.NullText = ""
         gLKGroup.EditValue = Nothing
         lycStartDate.Visibility = Utils.LayoutVisibility.Never
-        lycGroup.Visibility = Utils.LayoutVisibility.Never
         lycGroup.Visibility = Utils.LayoutVisibility.Never
         LayoutControlItem1.Visibility = Utils.LayoutVisibility.Never
         lycFrom.Visibility = Utils.LayoutVisibility.Never
@@ -285,7 +283,7 @@ Public Class XtraFrmMain
                     Dim sbFilter As StringBuilder = Nothing
                     sbFilter = New Text.StringBuilder
                     If datefrom.Text.Trim <> String.Empty Then
-                        sbFilter.Append(" (SELECT DATEADD(dd, 0, DATEDIFF(dd, 0, sr_movement.txn_datetime ))) <='" & Format(datefrom.DateTime, "yyyy/MM/dd") & "'")
+                        sbFilter.Append(" (SELECT DATEADD(dd, 0, DATEDIFF(dd, 0, sr_movement.txn_datetime ))) <='" & Format(datefrom.DateTime, g_dateConst) & "'")
                     End If
 
                     ' To initialization tab
@@ -569,7 +567,6 @@ Public Class XtraFrmMain
         If e.Node.Text.Trim = String.Empty Then
             Exit Sub
         End If
-        g_strSelectedReportTitle = e.Node.Text.Trim
         tvReport.SelectedNode = e.Node
         g_strSelectedReportTitle = e.Node.Text.Trim
         g_clsSelectedReportName = ConvertReportTitleToReportName(e.Node.Tag)
