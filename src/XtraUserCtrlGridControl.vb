@@ -322,7 +322,7 @@ Public Class XtraUserCtrlGridControl
 
         ' Load an image and add it to the collection of Images. 
 
-        Dim logo As Image = (getCompanyLogo(CInt(g_companyID.ToString())))
+        Dim logo As Image = getCompanyLogo(g_companyID)
 
         ' This is image index 0, which the header refers to as "[Image 0]".
         link.Images.Add(logo)
@@ -332,15 +332,14 @@ Public Class XtraUserCtrlGridControl
         ' Header: company details on the left, report name in the middle, logo on the right
         printHeaderArea.Content.AddRange(New String() {getCompanyInfo(g_companyID.ToString), m_strReportName, "[Image 0]"})
 
-        Dim printFootera As New PageFooterArea()
+        Dim printFooterArea As New PageFooterArea()
 
         ' The footer content goes left, centre and right; the empty string keeps the centre blank.
-        printFootera.Content.Add("Page [Page # of Pages #]")
-        printFootera.Content.Add("")
-        printFootera.Content.Add("Printed at" + "[Date Printed] " + "[Time Printed]" + " by " & g_username)
-        printFootera.LineAlignment = BrickAlignment.Center
-        Dim _header As New DevExpress.XtraPrinting.PageHeaderFooter(printHeaderArea, printFootera)
-        link.PageHeaderFooter = _header
+        printFooterArea.Content.Add("Page [Page # of Pages #]")
+        printFooterArea.Content.Add("")
+        printFooterArea.Content.Add("Printed at" + "[Date Printed] " + "[Time Printed]" + " by " & g_username)
+        printFooterArea.LineAlignment = BrickAlignment.Center
+        link.PageHeaderFooter = New DevExpress.XtraPrinting.PageHeaderFooter(printHeaderArea, printFooterArea)
 
         ' The document must be created before the preview can show pages.
         link.CreateDocument()
