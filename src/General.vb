@@ -42,8 +42,8 @@ Public Module General
     ''' </summary>
     Public g_datetimeconst As String = g_dateConst & " HH:mm:ss"
     ''' <summary>
-    ''' CommandTimeout is in seconds, so 1200 is 20 minutes. Only LookupCompanyProfile applies it;
-    ''' the other queries keep the default.
+    ''' CommandTimeout is in seconds, so 1200 is 20 minutes. LookupCompanyProfile and the clsReport
+    ''' queries apply it, all but LookupCustomerByCode; the other General queries keep the default.
     ''' </summary>
     Public g_ConstCommandTimeOut As Integer = 1200
     Public g_allowedDecimal As Integer = 3

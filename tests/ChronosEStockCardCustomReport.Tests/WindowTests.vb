@@ -1,6 +1,6 @@
 Imports DevExpress.XtraLayout.Utils
 
-''' <summary>The window's own jobs, against the stand-in, on rows each test inserts under a company id of its own.</summary>
+''' <summary>What the window itself does, against the stand-in, on rows each test inserts under a company id of its own.</summary>
 <Collection("database")>
 Public Class WindowTests
     <Fact>
