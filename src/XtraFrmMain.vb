@@ -16,7 +16,7 @@ Public Class XtraFrmMain
     Private m_strDailyStockFilterString As String = ""
     Private m_strStockSummaryFilterString As String = ""
     Dim username As String
-    Dim userloginname As String
+    Dim personname As String
     ' ---------------------------------------
     ' Event 
     Public Event customizeReportClose(ByVal sender As Object, ByVal e As EventArgs)
@@ -24,10 +24,10 @@ Public Class XtraFrmMain
     ' Property
     Public Property LoginPersonName() As String
         Get
-            LoginPersonName = userloginname
+            LoginPersonName = personname
         End Get
         Set(ByVal value As String)
-            userloginname = value
+            personname = value
         End Set
     End Property
     Public Property LoginUserName() As String
